@@ -1,0 +1,53 @@
+Partial Class EnemyEditor_Form
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents NormalEnemy_Radio As System.Windows.Forms.RadioButton
+    Friend WithEvents SpecialGFX_Radio As System.Windows.Forms.RadioButton
+    Friend WithEvents CharEnemy_Radio As System.Windows.Forms.RadioButton
+    Friend WithEvents Palette_PictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents EnemyForm_Combo As System.Windows.Forms.ComboBox
+    Friend WithEvents CharClass_Combo As System.Windows.Forms.ComboBox
+    Friend WithEvents EnemySize_Combo As System.Windows.Forms.ComboBox
+    Friend WithEvents GFXPointerHex_Text As System.Windows.Forms.TextBox
+    Friend WithEvents GFXPointerDec_Text As System.Windows.Forms.TextBox
+    Friend WithEvents GFXPointer_Label As System.Windows.Forms.Label
+    Friend WithEvents Palette_Combo As System.Windows.Forms.ComboBox
+    Friend WithEvents Enemy2_PictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents GFX_Tab As System.Windows.Forms.TabPage
+    Friend WithEvents Enemy_PictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents UndoEnemy_Button As System.Windows.Forms.Button
+    Friend WithEvents WElemVeryWeak_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents WElemFire_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents WElemIce_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents WElemLightning_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents WElemDarkness_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents WElemSacred_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents WElemAir_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents WElem6_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents Weakness_OptionBox As OptionBox.OptionBox
+    Friend WithEvents DElemFire_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DElemIce_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DElemLightning_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DElemDarkness_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DElemSacred_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DElemAir_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DElemAbsorbs_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DElemImmune_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DStatusPoison_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DStatusBlind_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DStatusSilence_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DStatusPiggy_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DStatusTiny_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DStatusFrog_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DStatusStone_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DStatusSwoon_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DStatusD_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DStatusPetrify_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DStatusBerserk_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DStatusCharm_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DStatusSleep_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DStatusHold_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DStatusFloat_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DStatusCurse_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents DProperties_OptionBox As OptionBox.OptionBox
+End Class
