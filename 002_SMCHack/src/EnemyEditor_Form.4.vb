@@ -1,12 +1,6 @@
 Partial Public Class EnemyEditor_Form
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Each enemy has its own byte record, and its length varies with the flag bits in byte 9.
-    ''' Inserting or removing a byte therefore replaces the record instead of writing in place.
-    ''' </summary>
-    Private EnemyStats()() As Byte
-
     Private Sub ItemsDropped_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ItemsDropped_Combo.DrawItem
 
         Dim i, j, DVal As Integer

@@ -1,12 +1,6 @@
 Partial Public Class EnemyEditor_Form
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' One byte record per enemy. Records vary in length because byte 9 holds flags for the
-    ''' optional bytes that follow from index 10. Any byte added or removed must update its flag.
-    ''' </summary>
-    Private EnemyStats()() As Byte
-
     Private Sub CounterAttack_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CounterAttack_Combo.SelectedIndexChanged
         Dim HasCounterAttack As Boolean = BitValue(EnemyStats(EnemyNumber)(9), 2)
         Dim ShouldHaveCounterAttack As Boolean = CounterAttack_Check.Checked

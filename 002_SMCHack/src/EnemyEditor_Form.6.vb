@@ -2,14 +2,6 @@ Partial Public Class EnemyEditor_Form
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' One record per monster, 0 to 223. Each record has 10 fixed bytes, and byte 9 flags which
-    ''' optional sections follow, in this order: bit 7 gives 3 attack bytes, bit 6 gives 3 defence
-    ''' bytes, bit 5 gives 1 weakness byte, and bits 4, 3 and 2 give 1 byte each. For example, byte
-    ''' 9 = &amp;HE0 makes a record of 10 + 3 + 3 + 1 = 17 bytes.
-    ''' </summary>
-    Private EnemyStats()() As Byte
-
-    ''' <summary>
     ''' Rebuilds the attack section from the checkboxes. Each Tag is a bit number, and Total is the
     ''' resulting mask, stored in 3 bytes with the low byte first. For example, tags 0 and 9 give
     ''' 513, stored as 01 02 00. If nothing was set before and nothing is ticked now, the record is

@@ -146,4 +146,17 @@ Public Class SNESSprite
             TileFormation(TileNo) = Value
         End Set
     End Property
+    ''' <summary>
+    ''' PalPtr holds one palette offset per tile. Colour 0 of every tile stays transparent.
+    ''' </summary>
+    Public Function ToBitmap(ByRef PalArray() As Byte, ByVal PalPtr() As Integer) As System.Drawing.Bitmap
+        Dim TmpBitmap As New System.Drawing.Bitmap(Me.TileX * 8, Me.TileY * 8), cnt As Integer
+        For cnt = 0 To Me.TileX * Me.TileY - 1
+            Dim TileBitmap As System.Drawing.Bitmap = Me.Tile(cnt).ToBitmap(PalArray, PalPtr(cnt))
+            If Me.TileForm(cnt).HFlip Then TileBitmap.RotateFlip(Drawing.RotateFlipType.RotateNoneFlipX)
+            If Me.TileForm(cnt).VFlip Then TileBitmap.RotateFlip(Drawing.RotateFlipType.RotateNoneFlipY)
+            InsertBitmap(TileBitmap, TmpBitmap, (cnt Mod Me.TileX) * 8, (cnt \ Me.TileX) * 8)
+        Next cnt
+        Return TmpBitmap
+    End Function
 End Class

@@ -1,0 +1,54 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Drives the forms as the program does: Main's own handlers and the forms' own event handlers,
+''' reached by name because the designers keep them private or Friend.
+''' </summary>
+Friend Module Helpers
+    Private Const Any As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
+
+    ''' <summary>Empties the shared image so that a test lays out only the bytes it needs.</summary>
+    Sub ClearRom()
+        Array.Clear(Main.FF4Rom, 0, Main.FF4Rom.Length)
+    End Sub
+
+    Function CallPrivate(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, Any).Invoke(target, args)
+    End Function
+
+    ''' <summary>A control or field of a form, by its name in the form's code.</summary>
+    Function Ctl(ByVal target As Object, ByVal name As String) As Object
+        Dim p As PropertyInfo = target.GetType().GetProperty(name, Any)
+        If p IsNot Nothing Then Return p.GetValue(target, Nothing)
+        Return target.GetType().GetField(name, Any).GetValue(target)
+    End Function
+
+    ''' <summary>
+    ''' Calls one of Main's Open_* handlers. Once the dialog it shows is up, act runs on it and the
+    ''' dialog is closed with result, as a click on OK or Cancel would.
+    ''' </summary>
+    Sub OpenFromMain(ByVal handler As String, ByVal act As Action(Of Form), Optional ByVal result As DialogResult = DialogResult.OK)
+        Dim failure As Exception = Nothing
+        Using frm As New Main, t As New Timer With {.Interval = 20}
+            AddHandler t.Tick, Sub()
+                                   Dim dlg As Form = Nothing
+                                   For Each f As Form In Application.OpenForms
+                                       If Not TypeOf f Is Main AndAlso f.Visible Then dlg = f
+                                   Next
+                                   If dlg Is Nothing Then Return
+                                   t.Stop()
+                                   Try
+                                       act(dlg)
+                                   Catch ex As Exception
+                                       failure = ex
+                                   End Try
+                                   dlg.DialogResult = result
+                               End Sub
+            t.Start()
+            CallPrivate(frm, handler, Nothing, EventArgs.Empty)
+        End Using
+        If failure IsNot Nothing Then Throw New Exception("in the dialog: " & failure.Message, failure)
+    End Sub
+End Module
