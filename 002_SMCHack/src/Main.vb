@@ -438,7 +438,7 @@ Public Class Main
         For i = 0 To 255
             ' The glyphs are laid out 32 per row in 8 rows, which is 256x64 and exactly fills
             ' PictureBox1.
-            e.Graphics.DrawImage(FF4Font(i), i Mod 32 * 8, i \ 32 * 8)
+            e.Graphics.DrawImage(FF4Font(i), (i Mod 32) * 8, (i \ 32) * 8)
         Next
     End Sub
 
@@ -450,13 +450,13 @@ Public Class Main
         ' The tilemap is 32x32 with 2 bytes per entry. The first byte selects a 32-byte 4bpp tile
         ' at &H44200. The second byte times 8 selects the palette start at &H46A00.
         For i = 0 To 1023
-            Fnct.DrawTile(FF4Rom, &H44200 + FF4Rom(&H46200 + i * 2) * 32, FF4Rom, &H46A00 + FF4Rom(&H46200 + i * 2 + 1) * 8, 4, e.Graphics, i Mod 32 * 8, i \ 32 * 8, 1, PaletteColors(15), Color.Black)
+            Fnct.DrawTile(FF4Rom, &H44200 + FF4Rom(&H46200 + i * 2) * 32, FF4Rom, &H46A00 + FF4Rom(&H46200 + i * 2 + 1) * 8, 4, e.Graphics, (i Mod 32) * 8, (i \ 32) * 8, 1, PaletteColors(15), Color.Black)
         Next
     End Sub
 
     Private Sub PictureBox1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
         ' Because the box is 256x64, the index is always between 0 and 255.
-        Dim [Char] As Integer = e.X \ 8 + e.Y \ 8 * 32
+        Dim [Char] As Integer = e.X \ 8 + (e.Y \ 8) * 32
         ' Chr of the index is shown here, not the game's own character.
         TextBox1.Text = CStr(Chr([Char])) & "   " & CStr([Char])
         Dim photo As Graphics = PictureBox2.CreateGraphics()

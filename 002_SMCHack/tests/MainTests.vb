@@ -26,4 +26,75 @@ Public Class MainTests
         Assert.Equal(5, Main.FF4Rom(512))
         Assert.Equal(6, Main.FF4Rom(1049087))
     End Sub
+
+    Private Shared Function Paint(ByVal frm As Main, ByVal handler As String, ByVal width As Integer, ByVal height As Integer) As Bitmap
+        Dim bmp As New Bitmap(width, height)
+        Using g As Graphics = Graphics.FromImage(bmp)
+            CallPrivate(frm, handler, Nothing, New PaintEventArgs(g, New Rectangle(0, 0, width, height)))
+        End Using
+        Return bmp
+    End Function
+
+    <Fact>
+    Public Sub FontViewShowsRowsOf32GlyphsAndAClickPicksTheGlyphUnderIt()
+        ClearRom()
+        ' Glyph 33 (row 1, column 1): its top left pixel has colour 3, which is red.
+        Main.FF4Rom(&H57200 + 33 * 16) = &H80
+        Main.FF4Rom(&H57200 + 33 * 16 + 1) = &H80
+        Fnct.PutColor(Main.FF4Rom, &H689D6, 248, 0, 0)
+        Using frm As New Main
+            CallPrivate(frm, "ExtractFont")
+            Dim view As Bitmap = Paint(frm, "PaintFont", 256, 64)
+            Assert.Equal(Color.FromArgb(248, 0, 0).ToArgb(), view.GetPixel(8, 8).ToArgb())
+            Assert.Equal(0, view.GetPixel(33, 0).A)
+
+            CallPrivate(frm, "PictureBox1_MouseDown", Nothing, New MouseEventArgs(MouseButtons.Left, 1, 8 + 3, 16 + 3, 0))
+            Assert.Equal("A   65", CType(Ctl(frm, "TextBox1"), TextBox).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TitleScreenMapFillsTheBoxRowByRow()
+        ClearRom()
+        ' Map entry 33 (row 1, column 1) shows tile 1, whose pixels all have colour 1: green.
+        Main.FF4Rom(&H46200 + 33 * 2) = 1
+        For row As Integer = 0 To 7
+            Main.FF4Rom(&H44200 + 32 + row * 2) = &HFF
+        Next
+        Fnct.PutColor(Main.FF4Rom, &H46A02, 0, 248, 0)
+        Using frm As New Main
+            Dim view As Bitmap = Paint(frm, "PaintIntroScreen", 260, 260)
+            Assert.Equal(Color.FromArgb(0, 248, 0).ToArgb(), view.GetPixel(15, 15).ToArgb())
+            Assert.Equal(Color.Black.ToArgb(), view.GetPixel(33, 0).ToArgb())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SaveWritesBackInTheLayoutThatWasLoaded()
+        Dim path As String = System.IO.Path.GetTempFileName()
+        Dim headerless(1048575) As Byte
+        headerless(0) = 5
+        File.WriteAllBytes(path, headerless)
+        Using frm As New Main
+            CallPrivate(frm, "LoadRom", path)
+            Main.FF4Rom(513) = 8
+            CallPrivate(frm, "File_Save", Nothing, EventArgs.Empty)
+        End Using
+        Dim saved() As Byte = File.ReadAllBytes(path)
+        Assert.Equal(1048576, saved.Length)
+        Assert.Equal({5, 8}, {saved(0), saved(1)})
+
+        Dim headered(1049087) As Byte
+        headered(512) = 4
+        File.WriteAllBytes(path, headered)
+        Using frm As New Main
+            CallPrivate(frm, "LoadRom", path)
+            Main.FF4Rom(0) = 3
+            CallPrivate(frm, "File_Save", Nothing, EventArgs.Empty)
+        End Using
+        saved = File.ReadAllBytes(path)
+        File.Delete(path)
+        Assert.Equal(1049088, saved.Length)
+        Assert.Equal({3, 4}, {saved(0), saved(512)})
+    End Sub
 End Class
