@@ -33,7 +33,7 @@ Public Class CombinationEditor_Form
     Private Sub FillLists()
         Dim Index As Integer
 
-        Combination_PictureBox.Image = Image.FromFile(Main.MainDir & "\BattleBackground.bmp")
+        Combination_PictureBox.Image = Image.FromFile(Main.MainDir & "/BattleBackground.bmp")
         Group1_Combo.BackColor = GetColor(Main.FF4Rom, 428498, 255)
         Group2_Combo.BackColor = GetColor(Main.FF4Rom, 428498, 255)
         Group3_Combo.BackColor = GetColor(Main.FF4Rom, 428498, 255)

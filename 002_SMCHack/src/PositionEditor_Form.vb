@@ -26,7 +26,7 @@ Public Class PositionEditor_Form
     Private PositionNumber As Integer, EnemyDragNumber As Integer = -1, EnemyDragAnchor As Point
     '------------------------------------------------------------------------------
     Private Sub FillLists()
-        Position_PictureBox.Image = Image.FromFile(MainDir + "\BattleBackground.bmp")
+        Position_PictureBox.Image = Image.FromFile(MainDir + "/BattleBackground.bmp")
 
         Position_List.Items.Clear()
         For i As Integer = 0 To &H91

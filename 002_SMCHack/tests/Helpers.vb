@@ -31,6 +31,8 @@ Friend Module Helpers
     ''' </summary>
     Sub OpenFromMain(ByVal handler As String, ByVal act As Action(Of Form), Optional ByVal result As DialogResult = DialogResult.OK)
         Dim failure As Exception = Nothing
+        ' Main_Load sets this to the folder the program starts in, which holds its bitmap.
+        Main.MainDir = AppDomain.CurrentDomain.BaseDirectory
         Using frm As New Main, t As New Timer With {.Interval = 20}
             AddHandler t.Tick, Sub()
                                    Dim dlg As Form = Nothing
@@ -51,4 +53,11 @@ Friend Module Helpers
         End Using
         If failure IsNot Nothing Then Throw New Exception("in the dialog: " & failure.Message, failure)
     End Sub
+
+    ''' <summary>The bytes of the shared image from offset on.</summary>
+    Function RomBytes(ByVal offset As Integer, ByVal count As Integer) As Byte()
+        Dim result(count - 1) As Byte
+        Array.Copy(Main.FF4Rom, offset, result, 0, count)
+        Return result
+    End Function
 End Module
