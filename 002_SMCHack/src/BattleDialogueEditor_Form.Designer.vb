@@ -82,7 +82,6 @@ Partial Class BattleDialogueEditor_Form
         'BattleDialogueEditor_Form
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.ClientSize = New System.Drawing.Size(438, 324)
         Me.ControlBox = False
         Me.Controls.Add(Me.Apply_Button)
         Me.Controls.Add(Me.Cancel_Button)
@@ -94,6 +93,7 @@ Partial Class BattleDialogueEditor_Form
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Battle Dialogue Editor"
+        Me.ClientSize = New System.Drawing.Size(438, 324)
         Me.ResumeLayout(False)
 
     End Sub

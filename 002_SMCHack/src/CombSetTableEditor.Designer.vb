@@ -223,7 +223,6 @@ Partial Class CombSetTableEditor
         'CombSetTableEditor
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.ClientSize = New System.Drawing.Size(526, 356)
         Me.ControlBox = False
         Me.Controls.Add(Me.Expl_Label)
         Me.Controls.Add(Me.Apply_Button)
@@ -248,6 +247,7 @@ Partial Class CombSetTableEditor
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "CombSetTableEditor"
+        Me.ClientSize = New System.Drawing.Size(526, 356)
         Me.ResumeLayout(False)
 
     End Sub

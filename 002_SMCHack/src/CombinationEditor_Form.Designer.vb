@@ -527,7 +527,6 @@ Imports System.Drawing
         'CombinationEditor_Form
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.ClientSize = New System.Drawing.Size(710, 308)
         Me.ControlBox = False
         Me.Controls.Add(Me.Undo_Label)
         Me.Controls.Add(Me.UndoAll_Button)
@@ -542,6 +541,7 @@ Imports System.Drawing
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Combination Editor"
+        Me.ClientSize = New System.Drawing.Size(710, 308)
         Me.Combination_TabControl.ResumeLayout(False)
         Me.General_Tab.ResumeLayout(False)
         Me.Details_Tab.ResumeLayout(False)

@@ -147,7 +147,6 @@ Partial Class DialogueEditor_Form
         'DialogueEditor_Form
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.ClientSize = New System.Drawing.Size(534, 436)
         Me.ControlBox = False
         Me.Controls.Add(Me.CheckBox2)
         Me.Controls.Add(Me.Button1)
@@ -167,6 +166,7 @@ Partial Class DialogueEditor_Form
         Me.Name = "DialogueEditor_Form"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "DialogueEditor"
+        Me.ClientSize = New System.Drawing.Size(534, 436)
         Me.ResumeLayout(False)
 
     End Sub

@@ -1480,7 +1480,6 @@ Partial Public Class EnemyEditor_Form
         'EnemyEditor_Form
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.ClientSize = New System.Drawing.Size(526, 372)
         Me.ControlBox = False
         Me.Controls.Add(Me.Enemy_TabControl)
         Me.Controls.Add(Me.Name_PictureBox)
@@ -1497,6 +1496,7 @@ Partial Public Class EnemyEditor_Form
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Enemy Editor"
+        Me.ClientSize = New System.Drawing.Size(526, 372)
         Me.Enemy_TabControl.ResumeLayout(False)
         Me.EnemyStats_Tab.ResumeLayout(False)
         Me.CreatureType_OptionBox.ResumeLayout(False)

@@ -406,7 +406,6 @@ Partial Class EnemyTableEditor_Form
         'EnemyTableEditor_Form
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.ClientSize = New System.Drawing.Size(454, 308)
         Me.ControlBox = False
         Me.Controls.Add(Me.EnemyTable_TabControl)
         Me.Controls.Add(Me.Apply_Button)
@@ -421,6 +420,7 @@ Partial Class EnemyTableEditor_Form
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Enemy Table Editor"
+        Me.ClientSize = New System.Drawing.Size(454, 308)
         Me.EnemyTable_TabControl.ResumeLayout(False)
         Me.CombatAbilities_Tab.ResumeLayout(False)
         Me.SpeedRange_Tab.ResumeLayout(False)

@@ -1659,7 +1659,6 @@ Partial Public Class ItemEditor_Form
         'ItemEditor_Form
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.ClientSize = New System.Drawing.Size(526, 372)
         Me.ControlBox = False
         Me.Controls.Add(Me.Name_PictureBox)
         Me.Controls.Add(Me.Undo_Label)
@@ -1678,6 +1677,7 @@ Partial Public Class ItemEditor_Form
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Item Editor"
+        Me.ClientSize = New System.Drawing.Size(526, 372)
         Me.Item_Tab.ResumeLayout(False)
         Me.Type_Tab.ResumeLayout(False)
         Me.OffensiveGear_Panel.ResumeLayout(False)

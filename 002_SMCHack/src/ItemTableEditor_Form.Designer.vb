@@ -726,7 +726,6 @@ Partial Public Class ItemTableEditor_Form
         'ItemTableEditor_Form
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.ClientSize = New System.Drawing.Size(454, 308)
         Me.ControlBox = False
         Me.Controls.Add(Me.Undo_Label)
         Me.Controls.Add(Me.UndoEntry_Button)
@@ -741,6 +740,7 @@ Partial Public Class ItemTableEditor_Form
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Item Table Editor"
+        Me.ClientSize = New System.Drawing.Size(454, 308)
         Me.ItemTable_TabControl.ResumeLayout(False)
         Me.Equip_Tab.ResumeLayout(False)
         Me.Equip_OptionBox.ResumeLayout(False)

@@ -236,7 +236,6 @@ Partial Class PeopleGFXViewer_Form
         'PeopleGFXViewer_Form
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.ClientSize = New System.Drawing.Size(454, 308)
         Me.ControlBox = False
         Me.Controls.Add(Me.Apply_Button)
         Me.Controls.Add(Me.OK_Button)
@@ -247,6 +246,7 @@ Partial Class PeopleGFXViewer_Form
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "People GFX Viewer"
+        Me.ClientSize = New System.Drawing.Size(454, 308)
         Me.PeopleGFX_TabControl.ResumeLayout(False)
         Me.Portrait_Tab.ResumeLayout(False)
         Me.BattlePics_Tab.ResumeLayout(False)

@@ -425,7 +425,6 @@ Partial Class PositionEditor_Form
         'PositionEditor_Form
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.ClientSize = New System.Drawing.Size(502, 340)
         Me.ControlBox = False
         Me.Controls.Add(Me.DragEnemy_Label)
         Me.Controls.Add(Me.Position_OptionBox)
@@ -442,6 +441,7 @@ Partial Class PositionEditor_Form
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Position Editor"
+        Me.ClientSize = New System.Drawing.Size(502, 340)
         Me.Position_OptionBox.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -515,7 +515,6 @@ Partial Class SpellEditor_Form
         'SpellEditor_Form
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.ClientSize = New System.Drawing.Size(526, 372)
         Me.ControlBox = False
         Me.Controls.Add(Me.Name_PictureBox)
         Me.Controls.Add(Me.Undo_Label)
@@ -532,6 +531,7 @@ Partial Class SpellEditor_Form
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Spell Editor"
+        Me.ClientSize = New System.Drawing.Size(526, 372)
         Me.Spell_Tab.ResumeLayout(False)
         Me.Spec_Tab.ResumeLayout(False)
         Me.Effect_Tab.ResumeLayout(False)

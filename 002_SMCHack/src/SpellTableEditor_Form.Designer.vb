@@ -246,7 +246,6 @@ Partial Class SpellTableEditor_Form
         'SpellTableEditor_Form
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.ClientSize = New System.Drawing.Size(454, 308)
         Me.ControlBox = False
         Me.Controls.Add(Me.Undo_Label)
         Me.Controls.Add(Me.SpellData_TabControl)
@@ -261,6 +260,7 @@ Partial Class SpellTableEditor_Form
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Spell Table Editor"
+        Me.ClientSize = New System.Drawing.Size(454, 308)
         Me.SpellData_TabControl.ResumeLayout(False)
         Me.Palette_Tab.ResumeLayout(False)
         Me.Component_OptionBox.ResumeLayout(False)

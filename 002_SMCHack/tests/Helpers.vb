@@ -9,9 +9,21 @@ Imports System.Reflection
 Friend Module Helpers
     Private Const Any As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
 
-    ''' <summary>Empties the shared image so that a test lays out only the bytes it needs.</summary>
+    ''' <summary>
+    ''' Empties the shared image so that a test lays out only the bytes it needs. The first enemy
+    ''' pointer stays valid (the records start right after the 224 pointers) and attack script 0
+    ''' is empty, so that the Enemy Editor opens on 224 empty 10-byte records; the 186 battle
+    ''' dialogue pointers point at the start of their data, an empty line.
+    ''' </summary>
     Sub ClearRom()
         Array.Clear(Main.FF4Rom, 0, Main.FF4Rom.Length)
+        Main.FF4Rom(&H728A0) = &H60
+        Main.FF4Rom(&H728A1) = &HA8
+        Main.FF4Rom(&H76230) = &HFF
+        For line As Integer = 0 To 185
+            Main.FF4Rom(&H77400 + line * 2) = &H74
+            Main.FF4Rom(&H77401 + line * 2) = &HF3
+        Next
     End Sub
 
     Function CallPrivate(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object

@@ -97,4 +97,19 @@ Public Class MainTests
         Assert.Equal(1049088, saved.Length)
         Assert.Equal({3, 4}, {saved(0), saved(512)})
     End Sub
+
+    <Fact>
+    Public Sub EveryDialogOpensWithItsDesignedClientHeight()
+        ClearRom()
+        Dim designed As New Dictionary(Of String, Integer) From {
+            {"Open_EnemyEditor", 372}, {"Open_EnemyTableEditor", 308}, {"Open_ItemEditor", 372},
+            {"Open_ItemTableEditor", 308}, {"Open_SpellEditor", 372}, {"Open_SpellTableEditor", 308},
+            {"Open_CombinationEditor", 308}, {"Open_CombinationSetEditor", 356}, {"Open_PositionEditor", 340},
+            {"Open_DialogueEditor", 436}, {"Open_BattleDialogueEditor", 324}, {"Open_PeopleGFXViewer", 308}}
+        Dim shown As New Dictionary(Of String, Integer)
+        For Each handler As String In designed.Keys
+            OpenFromMain(handler, Sub(dlg) shown(handler) = dlg.ClientSize.Height, DialogResult.Cancel)
+        Next
+        Assert.Equal(designed, shown)
+    End Sub
 End Class
