@@ -337,10 +337,10 @@ Partial Public Class ItemEditor_Form
         If Val(Value_Text.Text) = 1000 Then
             ItemValueCopy(ItemNumber) = 129
         ElseIf Val(Value_Text.Text) < 1270 Then
-            Value_Text.Text = CStr(Val(Value_Text.Text) \ 10 * 10)
+            Value_Text.Text = CStr((Val(Value_Text.Text) \ 10) * 10)
             ItemValueCopy(ItemNumber) = Val(Value_Text.Text) \ 10
         Else
-            Value_Text.Text = CStr(Val(Value_Text.Text) \ 1000 * 1000)
+            Value_Text.Text = CStr((Val(Value_Text.Text) \ 1000) * 1000)
             ItemValueCopy(ItemNumber) = CByte(Val(Value_Text.Text) \ 1000) + 128
         End If
     End Sub

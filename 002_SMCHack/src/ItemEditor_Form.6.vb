@@ -150,6 +150,7 @@ Partial Public Class ItemEditor_Form
                 If MaxResist >= 3 Then StatBonus += 1 Else StatBonus += 3
         End Select
         AbilityBonus_Text.Text = StatBonus
+        GearStatsCopy((ItemNumber * 8) + 7) = StatBonus
     End Sub
     'End GearStats
     'NOT AUTO GENERATED
@@ -182,6 +183,11 @@ Partial Public Class ItemEditor_Form
         GearStatsCopy(((ItemNumber * 8) + 4)) = (GearStatsCopy(((ItemNumber * 8) + 4)) And 128) + Properties_Combo.SelectedIndex
     End Sub
     'End Properties
+    'NOT AUTO GENERATED
+    Private Sub Description_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Description_Combo.SelectedIndexChanged
+        ItemDescIndexCopy(ItemNumber - 206) = Description_Combo.SelectedIndex
+    End Sub
+    'End Description
     'NOT AUTO GENERATED
     Private Sub RacialProp_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RacialProp_OptionBox.InternalCheckedChange
         Dim OptionCheck As CheckBox
@@ -227,7 +233,7 @@ Partial Public Class ItemEditor_Form
     'AUTO GENERATED
     Private Sub ApplyChanges(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Apply_Button.Click
         ' Names are 256 records of 9 bytes and values one byte per item.
-        Array.Copy(GearStatsCopy, 0, FF4Rom, &H79300, 1400)
+        Array.Copy(GearStatsCopy, 0, FF4Rom, &H79300, 1408)
         Array.Copy(ItemStatsCopy, 0, FF4Rom, &H79880, 288)
         Array.Copy(ItemNameCopy, 0, FF4Rom, &H78200, 2304)
         Array.Copy(ItemValueCopy, 0, FF4Rom, &H7A650, 256)

@@ -332,7 +332,7 @@ Public Class Main
     Private Sub Open_ItemEditor(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItemEditor_Button.Click
         Dim IEFrm As New ItemEditor_Form
         If IEFrm.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Array.Copy(IEFrm.GearStatsCopy, 0, FF4Rom, &H79300, 1400)
+            Array.Copy(IEFrm.GearStatsCopy, 0, FF4Rom, &H79300, 1408)
             Array.Copy(IEFrm.ItemStatsCopy, 0, FF4Rom, &H79880, 288)
             Array.Copy(IEFrm.ItemNameCopy, 0, FF4Rom, &H78200, 2304)
             Array.Copy(IEFrm.ItemValueCopy, 0, FF4Rom, &H7A650, 256)

@@ -13,7 +13,8 @@ Friend Module Helpers
     ''' Empties the shared image so that a test lays out only the bytes it needs. The first enemy
     ''' pointer stays valid (the records start right after the 224 pointers) and attack script 0
     ''' is empty, so that the Enemy Editor opens on 224 empty 10-byte records; the 186 battle
-    ''' dialogue pointers point at the start of their data, an empty line.
+    ''' dialogue pointers point at the start of their data, an empty line. The font is rebuilt from
+    ''' the image, as Main does after loading one.
     ''' </summary>
     Sub ClearRom()
         Array.Clear(Main.FF4Rom, 0, Main.FF4Rom.Length)
@@ -24,6 +25,9 @@ Friend Module Helpers
             Main.FF4Rom(&H77400 + line * 2) = &H74
             Main.FF4Rom(&H77401 + line * 2) = &HF3
         Next
+        Using frm As New Main
+            CallPrivate(frm, "ExtractFont")
+        End Using
     End Sub
 
     Function CallPrivate(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
@@ -39,9 +43,9 @@ Friend Module Helpers
 
     ''' <summary>
     ''' Calls one of Main's Open_* handlers. Once the dialog it shows is up, act runs on it and the
-    ''' dialog is closed with result, as a click on OK or Cancel would.
+    ''' dialog's own button (OK_Button by default) is clicked to close it.
     ''' </summary>
-    Sub OpenFromMain(ByVal handler As String, ByVal act As Action(Of Form), Optional ByVal result As DialogResult = DialogResult.OK)
+    Sub OpenFromMain(ByVal handler As String, ByVal act As Action(Of Form), Optional ByVal button As String = "OK_Button")
         Dim failure As Exception = Nothing
         ' Main_Load sets this to the folder the program starts in, which holds its bitmap.
         Main.MainDir = AppDomain.CurrentDomain.BaseDirectory
@@ -58,7 +62,7 @@ Friend Module Helpers
                                    Catch ex As Exception
                                        failure = ex
                                    End Try
-                                   dlg.DialogResult = result
+                                   CallPrivate(Ctl(dlg, button), "OnClick", EventArgs.Empty)
                                End Sub
             t.Start()
             CallPrivate(frm, handler, Nothing, EventArgs.Empty)
@@ -71,5 +75,13 @@ Friend Module Helpers
         Dim result(count - 1) As Byte
         Array.Copy(Main.FF4Rom, offset, result, 0, count)
         Return result
+    End Function
+
+    ''' <summary>The first control in parent whose Tag is tag, as the option boxes number them.</summary>
+    Function Tagged(ByVal parent As Control, ByVal tag As Integer) As Control
+        For Each c As Control In parent.Controls
+            If CStr(c.Tag) = CStr(tag) Then Return c
+        Next
+        Return Nothing
     End Function
 End Module

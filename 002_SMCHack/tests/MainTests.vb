@@ -108,7 +108,7 @@ Public Class MainTests
             {"Open_DialogueEditor", 436}, {"Open_BattleDialogueEditor", 324}, {"Open_PeopleGFXViewer", 308}}
         Dim shown As New Dictionary(Of String, Integer)
         For Each handler As String In designed.Keys
-            OpenFromMain(handler, Sub(dlg) shown(handler) = dlg.ClientSize.Height, DialogResult.Cancel)
+            OpenFromMain(handler, Sub(dlg) shown(handler) = dlg.ClientSize.Height, "Cancel_Button")
         Next
         Assert.Equal(designed, shown)
     End Sub
