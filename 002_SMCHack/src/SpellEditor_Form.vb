@@ -315,7 +315,7 @@ Public Class SpellEditor_Form
     End Sub
     Private Sub MPCost_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MPCost_Text.Leave
         MPCost_Text.Text = VerifyNumber(MPCost_Text.Text, 127)
-        SpellStatsCopy((SpellNumber * 6) + 5) = Val(MPCost_Text.Text)
+        SpellStatsCopy((SpellNumber * 6) + 5) = (SpellStatsCopy((SpellNumber * 6) + 5) And 128) + Val(MPCost_Text.Text)
     End Sub
     Private Sub Target_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Target_OptionBox.InternalCheckedChange
         ' The selected button index fills bits 5-7 and the casting time in bits 0-4 is kept. For

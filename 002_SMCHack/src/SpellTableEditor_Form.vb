@@ -61,11 +61,11 @@ Public Class SpellTableEditor_Form
             BrushColor.Color = GetColor(SpellColorCopy, PaletteNumber * 16 + Count * 2, 255)
             ' The selected colour gets a full 56-pixel ring; the others get a 50-pixel ring.
             If Count = ColorNumber Then
-                e.Graphics.FillEllipse(BorderColor, Count Mod 4 * BoxSize, Count \ 4 * BoxSize, BoxSize, BoxSize)
+                e.Graphics.FillEllipse(BorderColor, (Count Mod 4) * BoxSize, (Count \ 4) * BoxSize, BoxSize, BoxSize)
             Else
-                e.Graphics.FillEllipse(BorderColor, Count Mod 4 * BoxSize + BorderSize * 3, Count \ 4 * BoxSize + BorderSize * 3, ColorSize + BorderSize * 2, ColorSize + BorderSize * 2)
+                e.Graphics.FillEllipse(BorderColor, (Count Mod 4) * BoxSize + BorderSize * 3, (Count \ 4) * BoxSize + BorderSize * 3, ColorSize + BorderSize * 2, ColorSize + BorderSize * 2)
             End If
-            e.Graphics.FillEllipse(BrushColor, Count Mod 4 * BoxSize + BorderSize * 4, Count \ 4 * BoxSize + BorderSize * 4, ColorSize, ColorSize)
+            e.Graphics.FillEllipse(BrushColor, (Count Mod 4) * BoxSize + BorderSize * 4, (Count \ 4) * BoxSize + BorderSize * 4, ColorSize, ColorSize)
         Next Count
 
         BrushColor.Dispose()
@@ -96,7 +96,7 @@ Public Class SpellTableEditor_Form
 
         ' Cells are 56 pixels apart (48 + 1 * 8), four across and two down, so a click at (120,
         ' 70) picks colour 1 * 4 + 2 = 6.
-        ColorNumber = e.Y \ 56 * 4 + e.X \ 56
+        ColorNumber = (e.Y \ 56) * 4 + e.X \ 56
         UpdatePalette()
     End Sub
 
