@@ -348,7 +348,7 @@ Partial Public Class EnemyEditor_Form
 
     End Sub
 
-    Private Sub AttSeq_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles AttSeq_Combo.SelectedIndexChanged
+    Private Sub AttSeq_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles AttSeq_Combo.SelectedIndexChanged, Moon_Check.CheckedChanged
 
         Dim BINOffset, i As Integer
 
