@@ -3,12 +3,6 @@ Option Explicit On
 Public Class LocationMapViewer_Form
 	Inherits System.Windows.Forms.Form
 
-	''' <summary>
-	''' Holds &amp;H100000 plus &amp;H200 bytes; FileGet fills the whole array from the start of the
-	''' file.
-	''' </summary>
-	Private FF4Rom(&H100000 + &H200 - 1) As Byte
-
 	Private MapTile(&H800 \ &H10 - 1) As Bitmap      'Images used to draw the map
 
 	Private MapTile8(&HF, &HFF) As SNESTile
@@ -224,11 +218,6 @@ Public Class LocationMapViewer_Form
 	End Sub
 
 	Private Sub Startup(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
-		'Open theROM
-		FileOpen(1, "ff4.smc", OpenMode.Binary)
-		FileGet(1, FF4Rom)
-		FileClose(1)
 
 		'First, we need to load all the tiles.
 		Dim i As Integer

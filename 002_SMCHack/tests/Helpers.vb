@@ -43,7 +43,8 @@ Friend Module Helpers
 
     ''' <summary>
     ''' Calls one of Main's Open_* handlers. Once the dialog it shows is up, act runs on it and the
-    ''' dialog's own button (OK_Button by default) is clicked to close it.
+    ''' dialog's own button (OK_Button by default) is clicked to close it; a dialog without buttons
+    ''' is closed as its window's close box would.
     ''' </summary>
     Sub OpenFromMain(ByVal handler As String, ByVal act As Action(Of Form), Optional ByVal button As String = "OK_Button")
         Dim failure As Exception = Nothing
@@ -62,7 +63,7 @@ Friend Module Helpers
                                    Catch ex As Exception
                                        failure = ex
                                    End Try
-                                   CallPrivate(Ctl(dlg, button), "OnClick", EventArgs.Empty)
+                                   If button Is Nothing Then dlg.Close() Else CallPrivate(Ctl(dlg, button), "OnClick", EventArgs.Empty)
                                End Sub
             t.Start()
             CallPrivate(frm, handler, Nothing, EventArgs.Empty)
