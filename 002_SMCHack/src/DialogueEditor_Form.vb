@@ -292,10 +292,12 @@ Public Class DialogueEditor_Form
                     DialogueTemp(c) = 1
                     ' Skips the line feed that follows the carriage return in a CRLF pair.
                     n = n + 1
+                ElseIf Asc(TextBox1.Text.Chars(n)) = 10 Then
+                    DialogueTemp(c) = 1
                 End If
             End If
             c = c + 1
-            For b = c + 1 To 99
+            For b = c To 99
                 DialogueTemp(b) = &HFF
             Next
             DialoguePreview_PictureBox.Refresh()

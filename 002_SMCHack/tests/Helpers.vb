@@ -85,4 +85,17 @@ Friend Module Helpers
         Next
         Return Nothing
     End Function
+
+    ''' <summary>
+    ''' Gives glyph code a red top left pixel (colour 3 of the font palette) and rebuilds the font
+    ''' from the image, as Main does after loading one.
+    ''' </summary>
+    Sub MarkGlyph(ByVal code As Integer)
+        Main.FF4Rom(&H57200 + code * 16) = &H80
+        Main.FF4Rom(&H57200 + code * 16 + 1) = &H80
+        Fnct.PutColor(Main.FF4Rom, &H689D6, 248, 0, 0)
+        Using frm As New Main
+            CallPrivate(frm, "ExtractFont")
+        End Using
+    End Sub
 End Module

@@ -38,12 +38,9 @@ Public Class MainTests
     <Fact>
     Public Sub FontViewShowsRowsOf32GlyphsAndAClickPicksTheGlyphUnderIt()
         ClearRom()
-        ' Glyph 33 (row 1, column 1): its top left pixel has colour 3, which is red.
-        Main.FF4Rom(&H57200 + 33 * 16) = &H80
-        Main.FF4Rom(&H57200 + 33 * 16 + 1) = &H80
-        Fnct.PutColor(Main.FF4Rom, &H689D6, 248, 0, 0)
+        ' Glyph 33 sits at row 1, column 1.
+        MarkGlyph(33)
         Using frm As New Main
-            CallPrivate(frm, "ExtractFont")
             Dim view As Bitmap = Paint(frm, "PaintFont", 256, 64)
             Assert.Equal(Color.FromArgb(248, 0, 0).ToArgb(), view.GetPixel(8, 8).ToArgb())
             Assert.Equal(0, view.GetPixel(33, 0).A)
