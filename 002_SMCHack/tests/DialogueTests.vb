@@ -1,14 +1,6 @@
 Public Class DialogueTests
     Private Shared ReadOnly Red As Integer = Color.FromArgb(248, 0, 0).ToArgb()
 
-    Private Shared Function Paint(ByVal dlg As Form, ByVal width As Integer, ByVal height As Integer) As Bitmap
-        Dim bmp As New Bitmap(width, height)
-        Using g As Graphics = Graphics.FromImage(bmp)
-            CallPrivate(dlg, "PaintDialogues", Nothing, New PaintEventArgs(g, New Rectangle(0, 0, width, height)))
-        End Using
-        Return bmp
-    End Function
-
     <Fact>
     Public Sub DialogueViewerShowsAMessageOfTheFirstBank()
         ClearRom()
@@ -21,7 +13,7 @@ Public Class DialogueTests
                 Ctl(dlg, "Dialogue_List").SelectedIndex = 3
                 Assert.Equal("0.003: A", Ctl(dlg, "Dialogue_List").Text)
                 Assert.Equal("3   80610", Ctl(dlg, "Label1").Text)
-                Assert.Equal(Red, Paint(dlg, 240, 320).GetPixel(16, 8).ToArgb())
+                Assert.Equal(Red, Paint(dlg, "PaintDialogues", 240, 320).GetPixel(16, 8).ToArgb())
             End Sub)
     End Sub
 
@@ -35,7 +27,7 @@ Public Class DialogueTests
         Dim tops As New List(Of Integer)
         OpenFromMain("Open_DialogueEditor",
             Sub(dlg)
-                Paint(dlg, 240, 320)
+                Paint(dlg, "PaintDialogues", 240, 320)
                 Assert.True(Ctl(dlg, "Down_Button").Visible)
                 For i As Integer = 1 To 5
                     CallPrivate(Ctl(dlg, "Down_Button"), "OnClick", EventArgs.Empty)
@@ -78,7 +70,7 @@ Public Class DialogueTests
             Sub(dlg)
                 Ctl(dlg, "Dialogue_List").SelectedIndex = 5
                 Assert.Equal("005: Hi", Ctl(dlg, "Dialogue_List").Text)
-                Assert.Equal(Red, Paint(dlg, 208, 24).GetPixel(8, 8).ToArgb())
+                Assert.Equal(Red, Paint(dlg, "PaintDialogues", 208, 24).GetPixel(8, 8).ToArgb())
             End Sub)
     End Sub
 End Class

@@ -1,10 +1,4 @@
 Public Class EnemyTests
-    Private Shared Sub Type(ByVal dlg As Form, ByVal text As String, ByVal value As String)
-        Dim box As TextBox = Ctl(dlg, text)
-        box.Text = value
-        CallPrivate(box, "OnLeave", EventArgs.Empty)
-    End Sub
-
     Private Shared Sub Tick(ByVal dlg As Form, ByVal optionBox As String, ByVal tag As Integer)
         CallPrivate(Tagged(Ctl(dlg, optionBox), tag), "OnClick", EventArgs.Empty)
     End Sub

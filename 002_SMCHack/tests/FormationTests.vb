@@ -5,12 +5,6 @@ Public Class FormationTests
         CallPrivate(dlg, handler, box, EventArgs.Empty)
     End Sub
 
-    Private Shared Sub Type(ByVal dlg As Form, ByVal text As String, ByVal value As String)
-        Dim box As TextBox = Ctl(dlg, text)
-        box.Text = value
-        CallPrivate(box, "OnLeave", EventArgs.Empty)
-    End Sub
-
     <Fact>
     Public Sub CombinationEditorStoresAFormationThatMainCopiesBack()
         ClearRom()

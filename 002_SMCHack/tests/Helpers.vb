@@ -78,6 +78,22 @@ Friend Module Helpers
         Return result
     End Function
 
+    ''' <summary>Types value into a form's text box and leaves it, as a user would.</summary>
+    Sub Type(ByVal dlg As Form, ByVal text As String, ByVal value As String)
+        Dim box As TextBox = Ctl(dlg, text)
+        box.Text = value
+        CallPrivate(box, "OnLeave", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>What one of a form's Paint handlers draws, on a bitmap of the given size.</summary>
+    Function Paint(ByVal target As Form, ByVal handler As String, ByVal width As Integer, ByVal height As Integer) As Bitmap
+        Dim bmp As New Bitmap(width, height)
+        Using g As Graphics = Graphics.FromImage(bmp)
+            CallPrivate(target, handler, Nothing, New PaintEventArgs(g, New Rectangle(0, 0, width, height)))
+        End Using
+        Return bmp
+    End Function
+
     ''' <summary>The first control in parent whose Tag is tag, as the option boxes number them.</summary>
     Function Tagged(ByVal parent As Control, ByVal tag As Integer) As Control
         For Each c As Control In parent.Controls

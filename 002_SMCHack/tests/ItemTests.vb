@@ -1,10 +1,4 @@
 Public Class ItemTests
-    Private Shared Sub Type(ByVal dlg As Form, ByVal text As String, ByVal value As String)
-        Dim box As TextBox = Ctl(dlg, text)
-        box.Text = value
-        CallPrivate(box, "OnLeave", EventArgs.Empty)
-    End Sub
-
     Private Shared Sub SelectItem(ByVal dlg As Form, ByVal item As Integer)
         Ctl(dlg, "Item_List").SelectedIndex = item
     End Sub

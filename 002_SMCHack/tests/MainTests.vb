@@ -27,14 +27,6 @@ Public Class MainTests
         Assert.Equal(6, Main.FF4Rom(1049087))
     End Sub
 
-    Private Shared Function Paint(ByVal frm As Main, ByVal handler As String, ByVal width As Integer, ByVal height As Integer) As Bitmap
-        Dim bmp As New Bitmap(width, height)
-        Using g As Graphics = Graphics.FromImage(bmp)
-            CallPrivate(frm, handler, Nothing, New PaintEventArgs(g, New Rectangle(0, 0, width, height)))
-        End Using
-        Return bmp
-    End Function
-
     <Fact>
     Public Sub FontViewShowsRowsOf32GlyphsAndAClickPicksTheGlyphUnderIt()
         ClearRom()

@@ -1,10 +1,4 @@
 Public Class SpellTests
-    Private Shared Sub Type(ByVal dlg As Form, ByVal text As String, ByVal value As String)
-        Dim box As TextBox = Ctl(dlg, text)
-        box.Text = value
-        CallPrivate(box, "OnLeave", EventArgs.Empty)
-    End Sub
-
     <Fact>
     Public Sub SpellEditorStoresNamesStatsAndVisualsAndMainCopiesTheFourTablesBack()
         ClearRom()

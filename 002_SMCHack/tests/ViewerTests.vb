@@ -1,12 +1,4 @@
 Public Class ViewerTests
-    Private Shared Function Paint(ByVal dlg As Form, ByVal handler As String, ByVal width As Integer, ByVal height As Integer) As Bitmap
-        Dim bmp As New Bitmap(width, height)
-        Using g As Graphics = Graphics.FromImage(bmp)
-            CallPrivate(dlg, handler, Nothing, New PaintEventArgs(g, New Rectangle(0, 0, width, height)))
-        End Using
-        Return bmp
-    End Function
-
     Private Shared ReadOnly Red As Integer = Color.FromArgb(248, 0, 0).ToArgb()
     Private Shared ReadOnly Green As Integer = Color.FromArgb(0, 248, 0).ToArgb()
 
