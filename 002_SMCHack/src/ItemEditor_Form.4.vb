@@ -801,7 +801,7 @@ Partial Public Class ItemEditor_Form
         '
         Me.Validate_Button.Location = New System.Drawing.Point(8, 168)
         Me.Validate_Button.Name = "Validate_Button"
-        Me.Validate_Button.Size = New System.Drawing.Size(96, 20)
+        Me.Validate_Button.Size = New System.Drawing.Size(96, 22)
         Me.Validate_Button.TabIndex = 23
         Me.Validate_Button.Text = "Validate"
         '

@@ -79,7 +79,7 @@ Partial Class LocationMapViewer_Form
 		Me.Button1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
 		Me.Button1.Location = New System.Drawing.Point(568, 272)
 		Me.Button1.Name = "Button1"
-		Me.Button1.Size = New System.Drawing.Size(32, 20)
+		Me.Button1.Size = New System.Drawing.Size(32, 22)
 		Me.Button1.TabIndex = 3
 		Me.Button1.Text = "<"
 		'
@@ -88,7 +88,7 @@ Partial Class LocationMapViewer_Form
 		Me.Button2.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
 		Me.Button2.Location = New System.Drawing.Point(664, 272)
 		Me.Button2.Name = "Button2"
-		Me.Button2.Size = New System.Drawing.Size(32, 20)
+		Me.Button2.Size = New System.Drawing.Size(32, 22)
 		Me.Button2.TabIndex = 4
 		Me.Button2.Text = ">"
 		'
@@ -125,7 +125,7 @@ Partial Class LocationMapViewer_Form
 		'
 		Me.Button3.Location = New System.Drawing.Point(632, 272)
 		Me.Button3.Name = "Button3"
-		Me.Button3.Size = New System.Drawing.Size(32, 20)
+		Me.Button3.Size = New System.Drawing.Size(32, 22)
 		Me.Button3.TabIndex = 9
 		Me.Button3.Text = "Go"
 		'
