@@ -47,7 +47,7 @@ Public Class BattleDialogueEditor_Form
         Dim TempLen As Integer
 
         'Draw the textbar
-        e.Graphics.FillRectangle(New SolidBrush(Color.DarkBlue), 0, 0, 207, 23)
+        e.Graphics.FillRectangle(Brushes.DarkBlue, 0, 0, 207, 23)
         For Cou1 = 1 To 24
             e.Graphics.DrawImage(FF4Font(248), Cou1 * 8, 0)
             e.Graphics.DrawImage(FF4Font(253), Cou1 * 8, 16)
@@ -96,7 +96,7 @@ Public Class BattleDialogueEditor_Form
                     ' others; four characters then two &HFF move it by 4.
                     Cou4 += Cou3 - Cou1
                     Cou2 += 2
-                Case 2, 6, 7
+                Case 1, 2, 6, 7, 9
                     Cou2 += 1
                 Case 8
                     Cou2 += 1

@@ -17,8 +17,8 @@ Public Class CombSetTableEditor
         For x = 0 To 7
             CombBox(x).Items.Clear()
             For y = 0 To 511
-                If DecodeNumber(FF4Rom, 459264 + y * 8 + 4, 6, 2) And &H0 Then
-                    CombBox(x).Items.Add(Format(x, "000") & ": Empty Combination")
+                If DecodeNumber(FF4Rom, 459264 + y * 8 + 4, 2, 6) = 0 Then
+                    CombBox(x).Items.Add(Format(y, "000") & ": Empty Combination")
                 Else
                     ListSTR = ""
                     For z = 0 To 2

@@ -40,7 +40,7 @@ Public Class CombinationEditor_Form
 
         Combination_List.Items.Clear()
         For Index = 0 To 511 ' Fill combination list
-            If DecodeNumber(CombinationCopy, (Index * 8) + 4, 6, 2) And 0 Then
+            If DecodeNumber(CombinationCopy, (Index * 8) + 4, 2, 6) = 0 Then
                 Combination_List.Items.Add(Format(Index, "000") & ": Empty Combination")
             Else
                 Dim TextString As String = ""
@@ -81,7 +81,7 @@ Public Class CombinationEditor_Form
     End Sub
 
     Private Sub UpdateListEntry()
-        If DecodeNumber(CombinationCopy, CombinationNumber * 8 + 4, 6, 2) And 0 Then
+        If DecodeNumber(CombinationCopy, CombinationNumber * 8 + 4, 2, 6) = 0 Then
             Combination_List.Items(CombinationNumber) = Format(CombinationNumber, "000") & ": Empty Combination"
         Else
             Dim TextString As String = ""
@@ -299,10 +299,17 @@ Public Class CombinationEditor_Form
         ' Only this record's 8 bytes are reloaded; edits to other records stay.
         Array.Copy(Main.FF4Rom, 459264 + (CombinationNumber * 8), CombinationCopy, (CombinationNumber * 8), 8)
         UpdateForm()
+        UpdateListEntry()
     End Sub
 
     Private Sub UndoAllChanges(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoAll_Button.Click
         Array.Copy(Main.FF4Rom, 459264, CombinationCopy, 0, 4096)
+        Combination_List.BeginUpdate()
+        For CombinationNumber = 0 To 511
+            UpdateListEntry()
+        Next
+        Combination_List.EndUpdate()
+        CombinationNumber = Combination_List.SelectedIndex
         UpdateForm()
     End Sub
 

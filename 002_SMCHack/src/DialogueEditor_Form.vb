@@ -139,13 +139,15 @@ Public Class DialogueEditor_Form
         End While
         ' Four lines fit in one window; for example, 9 lines give 8 \ 4 + 1 = 3 windows.
         WindowNumber = (n - 1) \ 4 + 1
+        ' A window scrolled to in a longer text may lie past the end of this one.
+        If CurrentWindowNumber > WindowNumber - 4 Then CurrentWindowNumber = 0
         ' Only four window frames fit in the picture box, so longer messages are paged with Up and
         ' Down.
         If WindowNumber > 4 Then
 
             For y = 0 To 3
                 ' A frame is 30 by 9 tiles of 8 pixels, drawn every 80 pixels.
-                e.Graphics.FillRectangle(New SolidBrush(Color.DarkBlue), 0, y * 80, 240, 72)
+                e.Graphics.FillRectangle(Brushes.DarkBlue, 0, y * 80, 240, 72)
                 For x = 1 To 28
                     e.Graphics.DrawImage(FF4Font(&HF8), x * 8, y * 80)
                     e.Graphics.DrawImage(FF4Font(&HFD), x * 8, y * 80 + 64)
@@ -163,7 +165,7 @@ Public Class DialogueEditor_Form
             Down_Button.Visible = True
         Else
             For y = 0 To WindowNumber - 1
-                e.Graphics.FillRectangle(New SolidBrush(Color.DarkBlue), 0, y * 80, 240, 72)
+                e.Graphics.FillRectangle(Brushes.DarkBlue, 0, y * 80, 240, 72)
                 For x = 1 To 28
                     e.Graphics.DrawImage(FF4Font(&HF8), x * 8, y * 80)
                     e.Graphics.DrawImage(FF4Font(&HFD), x * 8, y * 80 + 64)
@@ -280,7 +282,10 @@ Public Class DialogueEditor_Form
         EncodeTextBox()
     End Sub
     Private Sub EncodeTextBox()
-        For n = 0 To TextBox1.Text.Length - 1
+        ' Clearing first leaves a 0 after the text, so no earlier, longer text shows.
+        Array.Clear(DialogueTemp, 0, DialogueTemp.Length)
+        ' The last byte of DialogueTemp stays free for that 0.
+        For n = 0 To Math.Min(TextBox1.Text.Length, DialogueTemp.Length - 1) - 1
             Dim Encoded(0) As Byte
             ' In VB, a Dim without an initializer inside a loop is not reset on each pass, so c
             ' keeps counting across characters.
@@ -302,6 +307,7 @@ Public Class DialogueEditor_Form
             Next
             DialoguePreview_PictureBox.Refresh()
         Next
+        DialoguePreview_PictureBox.Refresh()
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
@@ -309,12 +315,12 @@ Public Class DialogueEditor_Form
     End Sub
 
     Private Sub Button451_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        DialoguePreview_PictureBox.Refresh()
         ' Moves dialoffset past the next 0 terminator in bank 2, so it ends on the first byte of
-        ' the following message.
+        ' the following message; after the end of the bank it starts again at the first.
         While Dialogue2DataCopy(dialoffset) <> 0
-            dialoffset = dialoffset + 1
+            dialoffset = (dialoffset + 1) Mod Dialogue2DataCopy.Length
         End While
-        dialoffset = dialoffset + 1
+        dialoffset = (dialoffset + 1) Mod Dialogue2DataCopy.Length
+        DialoguePreview_PictureBox.Refresh()
     End Sub
 End Class

@@ -104,8 +104,8 @@ Partial Public Class EnemyEditor_Form
             ' Three leading spaces nest the actions under their conditions in the list.
             TargetListBox.Items.Add("   " & GetAttackSequenceString(&H76B00 + AttackSequenceOff))
 
-            ' Codes $E8 to $FE carry one parameter byte, which is skipped along with the code.
-            If (FF4Rom(&H76B00 + AttackSequenceOff) >= &HE8) And (FF4Rom(&H76B00 + AttackSequenceOff) <= &HFE) Then
+            ' Codes $E8 to $FA carry one parameter byte, which is skipped along with the code.
+            If (FF4Rom(&H76B00 + AttackSequenceOff) >= &HE8) And (FF4Rom(&H76B00 + AttackSequenceOff) <= &HFA) Then
                 AttackSequenceOff += 2
             Else
                 AttackSequenceOff += 1
@@ -150,11 +150,10 @@ Partial Public Class EnemyEditor_Form
                 Return "Do Nothing"
             Case 0 To 48
                 Return DecodeName(FF4Rom, &H78B00 + (FF4Rom(AttackOffset) * 6), 6)
-            Case 49 To 94
-                ' Codes 49 to 94 reuse the 6-byte name table from its start, so 49 reads the same
-                ' name as 0.
-                Return DecodeName(FF4Rom, &H78B00 + ((FF4Rom(AttackOffset) - 49) * 6), 6)
-            Case 95 To 191
+            Case 49 To 71
+                ' The 6-byte table holds names 0 to 71, so code 49 reads the name of entry 49.
+                Return DecodeName(FF4Rom, &H78B00 + (FF4Rom(AttackOffset) * 6), 6)
+            Case 72 To 191
                 ' Entries are 8 bytes, indexed from 72. Code 95 reads at &H78CB0 + 23 * 8 =
                 ' &H78D68.
                 Return DecodeName(FF4Rom, &H78CB0 + ((FF4Rom(AttackOffset) - 72) * 8), 8)

@@ -19,6 +19,8 @@ Partial Public Class EnemyEditor_Form
             Brush.Color = GetColor(FF4Rom, &HE7000 + EnemyGFXCopy(EnemyNumber * 4 + 1) * &H10 + I * 2, &HFF)
             e.Graphics.FillRectangle(Brush, I * 17 + 1, 1, 14, 14)
         Next
+        Brush.Dispose()
+        Brush2.Dispose()
     End Sub
 
 
@@ -51,7 +53,8 @@ Partial Public Class EnemyEditor_Form
     Private Sub GFXPointerHex_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles GFXPointerHex_Text.Leave
         Dim Number
         Try
-            Number = Val("&H" & GFXPointerHex_Text.Text)
+            ' The & suffix reads the digits as a Long, so FFFF gives 65535 and not -1.
+            Number = Val("&H" & GFXPointerHex_Text.Text & "&")
         Catch
             Number = 0
         End Try

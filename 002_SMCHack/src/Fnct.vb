@@ -13,6 +13,7 @@ Public Class Fnct
                 Exit For
             End If
             If str.Chars(J) = "@" Then                         ' if tag detected then...
+                NumberFix = False
                 If J + 1 > str.Length - 1 Then
                     ' Missing digits are padded right after the "@": "@7" at the end becomes
                     ' "@007".
@@ -331,6 +332,8 @@ Public Class Fnct
                 Return &H2F
             Case &HC8
                 Return &H3A
+            Case &HC9
+                Return &H2C
             Case &HFF
                 Return &H20
             Case 0
@@ -365,6 +368,8 @@ Public Class Fnct
                 Return &HC7
             Case &H3A
                 Return &HC8
+            Case &H2C
+                Return &HC9
             Case &H20
                 Return &HFF
             Case 0
@@ -395,7 +400,9 @@ Public Class Fnct
         ' start reading Rom and get each description's lenght. Repeat until which we want
         For i = 0 To 59
             Dim TmpString As String = Fnct.DecodeName(ArrayRef, TmpOffset, False)
-            TmpOffset = TmpOffset + (TmpString.Length + 1)
+            ' The decoded text may be shorter (trailing FFh) or longer ("@nnn" tags) than the
+            ' bytes read, so the next description starts after the 00h terminator.
+            TmpOffset = Array.IndexOf(ArrayRef, CByte(0), TmpOffset) + 1
             If i = DescNumber Then
                 Return TmpString
             End If

@@ -140,7 +140,7 @@ Partial Public Class ItemEditor_Form
                 RacialProp_OptionBox.Text = "Dmg x4 vs"
             Case 96 To 175
                 DefenseBase_Text.Text = CStr(DecodeNumber(GearStatsCopy, ItemNumber * 8 + 1, 8))
-                DefensePerc_Text.Text = CStr(DecodeNumber(GearStatsCopy, ItemNumber * 8 + 2, 8))
+                DefensePerc_Text.Text = CStr(DecodeNumber(GearStatsCopy, ItemNumber * 8 + 2, 7))
                 MagDefBase_Text.Text = CStr(DecodeNumber(GearStatsCopy, ItemNumber * 8 + 3, 8))
                 ' Defensive gear keeps the magic defence percentage in the low 7 bits of byte 0,
                 ' with bit 7 as the metallic flag.

@@ -35,8 +35,9 @@ Partial Public Class ItemEditor_Form
     'End Effect Changed
     'NOT AUTO GENERATED
     Private Sub Code_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Code_Combo.SelectedIndexChanged
-        ' Bit 7 belongs to HitAnim_Check, so the code index must stay below 128.
-        ItemStatsCopy(((ItemNumber - 176) * 6) + 4) = (ItemStatsCopy(((ItemNumber - 176) * 6) + 4) And 128) + Code_Combo.SelectedIndex
+        ' Bit 7 belongs to HitAnim_Check and bit 6 is not shown, so both are kept and the code
+        ' index must stay below 64.
+        ItemStatsCopy(((ItemNumber - 176) * 6) + 4) = (ItemStatsCopy(((ItemNumber - 176) * 6) + 4) And 192) + Code_Combo.SelectedIndex
     End Sub
     'End Code Changed
     'NOT AUTO GENERATED
@@ -66,6 +67,7 @@ Partial Public Class ItemEditor_Form
     'NOT AUTO GENERATED
     Private Sub AbilityBonus_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AbilityBonus_Text.Leave
         Dim OptionCombo As ComboBox
+        AbilityBonus_Text.Text = CStr(VerifyNumber(AbilityBonus_Text.Text, 255))
         For Each Option_Opt As Control In AbilityBonus_OptionBox.Controls
             If TypeOf Option_Opt Is ComboBox Then
                 OptionCombo = CType(Option_Opt, ComboBox)
@@ -82,7 +84,7 @@ Partial Public Class ItemEditor_Form
                 End If
             End If
         Next
-        ' CType from text to Byte throws when the text is not a number from 0 to 255.
+        ' The text was made a number from 0 to 255 above, so CType to Byte does not throw.
         GearStatsCopy((ItemNumber * 8) + 7) = CType(AbilityBonus_Text.Text, Byte)
     End Sub
     'End Ability Bonus Changed

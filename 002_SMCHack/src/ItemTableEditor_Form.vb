@@ -150,9 +150,9 @@ Partial Public Class ItemTableEditor_Form
             tempstring = DecodeName(DescriptionCopy, Index, False)
             Description_List.Items.Add(Format(i, "00") & ": " & tempstring)
             DescriptionString(i) = tempstring
-            ' Skip the string plus its one terminator byte. For example, "AB" then "C" end at
-            ' index 5.
-            Index = Index + tempstring.Length + 1
+            ' Skip past the string's 00h terminator. For example, "AB" then "C" end at index 5;
+            ' trailing FFh bytes and "@nnn" tags make the text and byte lengths differ.
+            Index = Array.IndexOf(DescriptionCopy, CByte(0), Index) + 1
         Next i
         ' Total bytes read, including terminators; this is the starting figure for the chars-left
         ' count.
@@ -446,8 +446,10 @@ Partial Public Class ItemTableEditor_Form
                 FillProperty()
                 Property_list.SelectedIndex = PropertyNumber
             Case 2     ' Item descriptions tab
+                ' Only this entry is reloaded; unapplied edits of the others stay.
                 DescriptionString(DescriptionNumber) = GetDescription(FF4Rom, &H7B02B, DescriptionNumber)
-                FillDescription()
+                Description_List.Items(DescriptionNumber) = Format(DescriptionNumber, "00") & ": " & DescriptionString(DescriptionNumber)
+                UpdateDescription()
                 Description_List.SelectedIndex = DescriptionNumber
         End Select
 

@@ -207,7 +207,10 @@ Public Class LocationMapViewer_Form
 			End If
 
 			'then draw it as you normally would
-			MapTile(i) = New Bitmap(MapTile16(Tileset, i).ToBitmap(FF4Rom, BorderPalette), &H10, &H10)
+			If MapTile(i) IsNot Nothing Then MapTile(i).Dispose()
+			Using TileBitmap As Bitmap = MapTile16(Tileset, i).ToBitmap(FF4Rom, BorderPalette)
+				MapTile(i) = New Bitmap(TileBitmap, &H10, &H10)
+			End Using
 		Next i
 
 		If ResetMap Then
@@ -318,6 +321,9 @@ Public Class LocationMapViewer_Form
 	Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 		LocNo = LocNo + 1
 
+		If LocNo > &H1FF Then
+			LocNo = &H1FF
+		End If
 
 		ResetTiles(True)
 
@@ -383,8 +389,8 @@ Public Class LocationMapViewer_Form
 
 	Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 		If LocNo_Text.Text <> "" Then
-			' CInt raises an exception for text that is not a number.
-			LocNo = CInt(LocNo_Text.Text)
+			' Text that is not a number gives 0, and the value is kept within the 512 maps.
+			LocNo = Fnct.VerifyNumber(LocNo_Text.Text, &H1FF)
 
 			ResetTiles(True)
 

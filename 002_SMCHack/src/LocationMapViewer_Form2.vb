@@ -90,7 +90,7 @@ Partial Public Class LocationMapViewer_Form2
                 Next A
                 ' One palette colour becomes transparent, so the second map layer in PaintLocation
                 ' shows the first one beneath it.
-                LocationTile(P, T).MakeTransparent(GetColor(FF4Rom, &HA6000 + TilesetNumber * &H80 + DecodeNumber(FF4Rom, (&HA2C00 + A * 256) + T * 2 + 1, 2, 3) * &H10, 255))
+                LocationTile(P, T).MakeTransparent(GetColor(FF4Rom, &HA6000 + TilesetNumber * &H80 + DecodeNumber(FF4Rom, &HA2000 + P * &H400 + T * 2 + 1, 2, 3) * &H10, 255))
             Next T
         Next P
 

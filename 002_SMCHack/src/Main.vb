@@ -271,6 +271,8 @@ Public Class Main
     ''' </summary>
     Private Sub SaveRom(ByVal Filename As String)
         Dim BitBucket(0) As Integer
+        ' Binary mode keeps a longer old file's tail, so the old file goes first.
+        IO.File.Delete(Filename)
         FileOpen(1, Filename, OpenMode.Binary)
         If JapROM = False Then
             FilePut(1, FF4Rom)
@@ -463,6 +465,7 @@ Public Class Main
         photo.Clear(Color.Black)
         ' This drawing is not kept. The next paint of PictureBox2 redraws the title screen.
         photo.DrawImage(FF4Font([Char]), 0, 0, 260, 260)
+        photo.Dispose()
     End Sub
 
     Private Sub File_Open(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click

@@ -85,12 +85,12 @@ Public Class OverworldMapViewer_Form
         ' The trackbar value is the on-screen size of a tile in pixels, from 2 to 64.
         Dim size As Integer = TrackBar1.Value
 
-        ' The range is 255 rows or columns minus what fits on screen, plus 10. For example, a
-        ' width of 512 at size 16 gives 255 - 32 + 10 = 233.
-        HScrollBar1.Maximum = CInt(255 - PictureBox1.Width / size + 10)
+        ' The range is 255 rows or columns (63 on the moon) minus what fits on screen, plus 10.
+        ' For example, a width of 512 at size 16 gives 255 - 32 + 10 = 233.
+        HScrollBar1.Maximum = CInt(IIf(Map_OptionBox.selected = 2, 63, 255) - PictureBox1.Width / size + 10)
         ' Clamped so that the Maximum is never set below 0.
         If HScrollBar1.Maximum < 0 Then HScrollBar1.Maximum = 0
-        VScrollBar1.Maximum = CInt(255 - PictureBox1.Height / size + 10)
+        VScrollBar1.Maximum = CInt(IIf(Map_OptionBox.selected = 2, 63, 255) - PictureBox1.Height / size + 10)
         If VScrollBar1.Maximum < 0 Then VScrollBar1.Maximum = 0
 
         Select Case Map_OptionBox.selected
@@ -283,7 +283,7 @@ Public Class OverworldMapViewer_Form
     End Sub
 
     Private Sub MapClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
-        Debug.WriteLine(CStr(HScrollBar1.Value + e.X \ 16) + " " + CStr((VScrollBar1.Value + e.Y \ 16)))
+        Debug.WriteLine(CStr(HScrollBar1.Value + e.X \ TrackBar1.Value) + " " + CStr((VScrollBar1.Value + e.Y \ TrackBar1.Value)))
     End Sub
 
     Private Sub ChangeMapNumber(ByVal sender As Object, ByVal e As System.EventArgs) Handles Map_OptionBox.InternalCheckedChange

@@ -353,15 +353,14 @@ Public Class PeopleGFXViewer_Form
         Dim PPal As Color
         Dim PPalO As Integer
 
-        PPal = Fnct.GetColor(Main.FF4Rom, 428240 + PortraitNumber * 16, 255)
-
         ' Portraits 14 to 16 have no palette slot of their own and use the one at 428256, which is
-        ' the slot of portrait 1. PPal above is still read at 428240 + PortraitNumber * 16.
+        ' the slot of portrait 1. PPal is read from the same palette.
         If PortraitNumber <= 13 Then
             PPalO = 428240 + (PortraitNumber * 16)
         Else
             PPalO = 428256
         End If
+        PPal = Fnct.GetColor(Main.FF4Rom, PPalO, 255)
 
         For i = 0 To 15
             ' Each portrait is 384 bytes, which is 16 tiles of 24 bytes, drawn as a 4 by 4 grid

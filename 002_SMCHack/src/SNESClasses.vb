@@ -102,6 +102,7 @@ Public Class SNESSprite
 
     Public Sub New(ByVal DimX As Integer, ByVal DimY As Integer)
         ReDim TileArray(DimX * DimY - 1)
+        ReDim TileFormation(DimX * DimY - 1)
         Me.TileX = DimX
         Me.TileY = DimY
         For cnt As Integer = 0 To DimX * DimY - 1
@@ -156,6 +157,7 @@ Public Class SNESSprite
             If Me.TileForm(cnt).HFlip Then TileBitmap.RotateFlip(Drawing.RotateFlipType.RotateNoneFlipX)
             If Me.TileForm(cnt).VFlip Then TileBitmap.RotateFlip(Drawing.RotateFlipType.RotateNoneFlipY)
             InsertBitmap(TileBitmap, TmpBitmap, (cnt Mod Me.TileX) * 8, (cnt \ Me.TileX) * 8)
+            TileBitmap.Dispose()
         Next cnt
         Return TmpBitmap
     End Function

@@ -276,9 +276,9 @@ Public Class SpellEditor_Form
         End If
     End Sub
     Private Sub Code_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Code_Combo.SelectedIndexChanged
-        ' Bit 7 of byte 4 belongs to HitAnim_Check and is kept. The combo index becomes the low
-        ' bits.
-        SpellStatsCopy(SpellNumber * 6 + 4) = (SpellStatsCopy(SpellNumber * 6 + 4) And 128) + Code_Combo.SelectedIndex
+        ' Bit 7 of byte 4 belongs to HitAnim_Check and is kept, and so is bit 6, which the combo
+        ' does not show. The combo index becomes the low bits.
+        SpellStatsCopy(SpellNumber * 6 + 4) = (SpellStatsCopy(SpellNumber * 6 + 4) And 192) + Code_Combo.SelectedIndex
     End Sub
     Private Sub Byte1_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Byte1_Text.Leave
         Byte1_Text.Text = VerifyNumber(Byte1_Text.Text, 255)

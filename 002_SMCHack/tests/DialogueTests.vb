@@ -35,8 +35,13 @@ Public Class DialogueTests
                 tops.Add(Ctl(dlg, "CurrentWindowNumber"))
                 CallPrivate(Ctl(dlg, "Up_Button"), "OnClick", EventArgs.Empty)
                 tops.Add(Ctl(dlg, "CurrentWindowNumber"))
+                ' A one-line test text is shown from its first window.
+                Ctl(dlg, "TextBox1").Text = "Hi"
+                Ctl(dlg, "CheckBox1").Checked = True
+                Paint(dlg, "PaintDialogues", 240, 320)
+                tops.Add(Ctl(dlg, "CurrentWindowNumber"))
             End Sub)
-        Assert.Equal({3, 2}, tops)
+        Assert.Equal({3, 2, 0}, tops)
     End Sub
 
     <Fact>
@@ -45,18 +50,21 @@ Public Class DialogueTests
         Dim encoded As New List(Of Byte())
         OpenFromMain("Open_DialogueEditor",
             Sub(dlg)
-                Ctl(dlg, "CheckBox1").Checked = True
                 Dim box As TextBox = Ctl(dlg, "TextBox1")
                 Dim temp() As Byte = Ctl(dlg, "DialogueTemp")
-                For Each typed As String In {"He", "H", "A" & vbLf & "B", "A" & vbCrLf & "B"}
+                ' Longer than the buffer; byte 150 then shows whether a later, short text leaves
+                ' letters behind.
+                box.Text = New String("A"c, 1200)
+                Ctl(dlg, "CheckBox1").Checked = True
+                For Each typed As String In {"He", "H", "A" & vbLf & "B", "A" & vbCrLf & "B", ""}
                     box.Text = typed
-                    encoded.Add(temp.Take(4).ToArray())
+                    encoded.Add(temp.Take(4).Concat({temp(150)}).ToArray())
                 Next
             End Sub)
         Dim H As Byte = Fnct.EncodeName("H", 1)(0), e As Byte = Fnct.EncodeName("e", 1)(0)
         Dim A As Byte = Fnct.EncodeName("A", 1)(0), B As Byte = Fnct.EncodeName("B", 1)(0)
-        Assert.Equal(New Byte()() {New Byte() {H, e, &HFF, &HFF}, New Byte() {H, &HFF, &HFF, &HFF},
-                                   New Byte() {A, 1, B, &HFF}, New Byte() {A, 1, B, &HFF}}, encoded)
+        Assert.Equal(New Byte()() {New Byte() {H, e, &HFF, &HFF, 0}, New Byte() {H, &HFF, &HFF, &HFF, 0},
+                                   New Byte() {A, 1, B, &HFF, 0}, New Byte() {A, 1, B, &HFF, 0}, New Byte() {0, 0, 0, 0, 0}}, encoded)
     End Sub
 
     <Fact>
@@ -66,10 +74,16 @@ Public Class DialogueTests
         ' Line 5 points 3 bytes into the data: "Hi".
         Main.FF4Rom(&H77400 + 5 * 2) = &H74 + 3
         Array.Copy(Fnct.EncodeName("Hi", 2), 0, Main.FF4Rom, &H77574 + 3, 2)
+        Main.FF4Rom(&H77400 + 6 * 2) = &H74 + 6
+        Main.FF4Rom(&H77574 + 6) = 1
+        Main.FF4Rom(&H77574 + 7) = Fnct.EncodeName("H", 1)(0)
         OpenFromMain("Open_BattleDialogueEditor",
             Sub(dlg)
                 Ctl(dlg, "Dialogue_List").SelectedIndex = 5
                 Assert.Equal("005: Hi", Ctl(dlg, "Dialogue_List").Text)
+                Assert.Equal(Red, Paint(dlg, "PaintDialogues", 208, 24).GetPixel(8, 8).ToArgb())
+                ' Line 6: code 1, which draws nothing, then "H".
+                Ctl(dlg, "Dialogue_List").SelectedIndex = 6
                 Assert.Equal(Red, Paint(dlg, "PaintDialogues", 208, 24).GetPixel(8, 8).ToArgb())
             End Sub)
     End Sub

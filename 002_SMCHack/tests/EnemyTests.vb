@@ -17,6 +17,9 @@ Public Class EnemyTests
                 Type(dlg, "GP_Text", "300")
                 Type(dlg, "XP_Text", "500")
                 Ctl(dlg, "Palette_Combo").SelectedIndex = 9
+                ' A pointer of 8000h or more keeps its value when its hex box is left.
+                Type(dlg, "GFXPointerDec_Text", "40000")
+                CallPrivate(Ctl(dlg, "GFXPointerHex_Text"), "OnLeave", EventArgs.Empty)
                 ' Takes damage from blindness: a 3-byte block after byte 9, flag 64.
                 Tick(dlg, "DProperties_OptionBox", 9)
                 Assert.Equal(13, records(2).Length)
@@ -32,6 +35,29 @@ Public Class EnemyTests
         Assert.Equal(New Byte() {44, 1}, RomBytes(&H72200 + 2 * 2, 2))
         Assert.Equal(New Byte() {244, 1}, RomBytes(&H723C0 + 2 * 2, 2))
         Assert.Equal(9, Main.FF4Rom(&H7CC00 + 2 * 4 + 1))
+        Assert.Equal(New Byte() {&H40, &H9C}, RomBytes(&H7CC00 + 2 * 4 + 2, 2))
+    End Sub
+
+    <Fact>
+    Public Sub AttackScriptListNamesEachCodeAndEndsWithItsSequence()
+        ClearRom()
+        ' Moon script 0: condition set 0 ("Always") with attack sequence 0, which is spell 50,
+        ' then End of Turn, then the end. Sequence 1 (spell 3) follows.
+        Main.FF4Rom(&H738C1) = 0
+        Main.FF4Rom(&H738C2) = &HFF
+        Main.FF4Rom(&H76801) = &HFF
+        Array.Copy(New Byte() {&HFF, &HFF, &HFF, &HFF}, 0, Main.FF4Rom, &H76900, 4)
+        Array.Copy(New Byte() {50, &HFE, &HFF, 3, &HFF}, 0, Main.FF4Rom, &H76B00, 5)
+        Array.Copy(Fnct.EncodeName("Fifty", 6), 0, Main.FF4Rom, &H78B00 + 50 * 6, 6)
+        Dim shown As New List(Of String)
+        OpenFromMain("Open_EnemyEditor",
+            Sub(dlg)
+                Ctl(dlg, "Moon_Check").Checked = True
+                For Each line As Object In Ctl(dlg, "AttSeq_List").Items
+                    shown.Add(line)
+                Next
+            End Sub, "Cancel_Button")
+        Assert.Equal({"Always", "   Fifty", "   End of Turn"}, shown)
     End Sub
 
     <Fact>

@@ -32,6 +32,31 @@ Public Class ItemTests
     End Sub
 
     <Fact>
+    Public Sub BoxesRepairTagsLimitBonusesAndKeepTheFlagBitBesideTheDefence()
+        ClearRom()
+        ' Item 96, defensive gear: 50 percent with the flag bit 7 of byte 2 set.
+        Main.FF4Rom(&H79300 + 96 * 8 + 2) = &H80 + 50
+        ' Item 180's code byte: code 5 with bit 6 set, which the code box does not show.
+        Main.FF4Rom(&H79880 + 4 * 6 + 4) = &H45
+        Dim gear() As Byte = Nothing
+        OpenFromMain("Open_ItemEditor",
+            Sub(dlg)
+                gear = Ctl(dlg, "GearStatsCopy")
+                SelectItem(dlg, 3)
+                Type(dlg, "Name_Text", "@7A@1B")
+                Type(dlg, "AbilityBonus_Text", "300")
+                SelectItem(dlg, 96)
+                Assert.Equal("50", Ctl(dlg, "DefensePerc_Text").Text)
+                CallPrivate(Ctl(dlg, "DefensePerc_Text"), "OnLeave", EventArgs.Empty)
+                SelectItem(dlg, 180)
+            End Sub)
+        Assert.Equal(New Byte() {7, Fnct.EncodeName("A", 1)(0), 1, Fnct.EncodeName("B", 1)(0)}, RomBytes(&H78200 + 3 * 9, 4))
+        Assert.Equal(255, Main.FF4Rom(&H79300 + 3 * 8 + 7))
+        Assert.Equal(&H80 + 50, Main.FF4Rom(&H79300 + 96 * 8 + 2))
+        Assert.Equal(&H45, Main.FF4Rom(&H79880 + 4 * 6 + 4))
+    End Sub
+
+    <Fact>
     Public Sub PriceIsKeptInTensBelow1270AndInThousandsFrom1000()
         ClearRom()
         Dim stored As New List(Of String)
@@ -69,5 +94,29 @@ Public Class ItemTests
             expected(i) = &HF0
         Next
         Assert.Equal(expected, RomBytes(&H7B02B, 469))
+    End Sub
+
+    <Fact>
+    Public Sub DescriptionsStartAfterEachTerminatorAndUndoingOneKeepsTheOthersEdits()
+        ClearRom()
+        ' Description 0 is "A" padded with two FFh bytes; 1 is "B", 2 is "C".
+        Array.Copy(New Byte() {Fnct.EncodeName("A", 1)(0), &HFF, &HFF, 0, Fnct.EncodeName("B", 1)(0), 0,
+                               Fnct.EncodeName("C", 1)(0), 0}, 0, Main.FF4Rom, &H7B02B, 8)
+        Dim shown As New List(Of String)
+        OpenFromMain("Open_ItemTableEditor",
+            Sub(dlg)
+                Dim list As ListBox = Ctl(dlg, "Description_List")
+                Ctl(dlg, "ItemTable_TabControl").SelectedIndex = 2
+                shown.Add(list.Items(1))
+                list.SelectedIndex = 1
+                Type(dlg, "Description_Text", "X")
+                list.SelectedIndex = 2
+                Type(dlg, "Description_Text", "Y")
+                CallPrivate(Ctl(dlg, "UndoEntry_Button"), "OnClick", EventArgs.Empty)
+                shown.Add(list.Items(1))
+                shown.Add(list.Items(2))
+                shown.Add(Ctl(dlg, "Description_Text").Text)
+            End Sub, "Cancel_Button")
+        Assert.Equal({"01: B", "01: X", "02: C", "C"}, shown)
     End Sub
 End Class

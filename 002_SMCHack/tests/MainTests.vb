@@ -72,6 +72,14 @@ Public Class MainTests
         Dim saved() As Byte = File.ReadAllBytes(path)
         Assert.Equal(1048576, saved.Length)
         Assert.Equal({5, 8}, {saved(0), saved(1)})
+        ' Saved as over a longer file, it still has the length of a headerless image.
+        Dim other As String = System.IO.Path.GetTempFileName()
+        File.WriteAllBytes(other, New Byte(1049087) {})
+        Using frm As New Main
+            CallPrivate(frm, "SaveRom", other)
+        End Using
+        Assert.Equal(1048576, File.ReadAllBytes(other).Length)
+        File.Delete(other)
 
         Dim headered(1049087) As Byte
         headered(512) = 4

@@ -23,5 +23,7 @@ Public Class SNESClassesTests
         Assert.Equal(Color.FromArgb(255, 32, 0, 0), bmp.GetPixel(15, 15))
         Assert.Equal(0, bmp.GetPixel(1, 0).A)
         Assert.Equal(0, bmp.GetPixel(8, 0).A)
+        ' A sprite made from its size alone has blank tiles, drawn unflipped.
+        Assert.Equal(0, New SNESSprite(1, 1).ToBitmap(pal, {0}).GetPixel(0, 0).A)
     End Sub
 End Class

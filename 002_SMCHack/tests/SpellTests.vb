@@ -20,12 +20,15 @@ Public Class SpellTests
     End Sub
 
     <Fact>
-    Public Sub MPCostAndIgnoreWallsShareByte5()
+    Public Sub BoxesKeepTheFlagBitsThatShareTheirByte()
         ClearRom()
+        ' Spell 0's code byte: code 5 with bit 6 set, which the code box does not show.
+        Main.FF4Rom(&H799A0 + 4) = &H45
         Dim stored As New List(Of Byte)
         OpenFromMain("Open_SpellEditor",
             Sub(dlg)
                 Dim stats() As Byte = Ctl(dlg, "SpellStatsCopy")
+                stored.Add(stats(4))
                 Type(dlg, "MPCost_Text", "20")
                 Ctl(dlg, "IgnoreWalls_Check").Checked = True
                 stored.Add(stats(5))
@@ -34,7 +37,7 @@ Public Class SpellTests
                 Ctl(dlg, "IgnoreWalls_Check").Checked = False
                 stored.Add(stats(5))
             End Sub, "Cancel_Button")
-        Assert.Equal(New Byte() {148, 255, 127}, stored)
+        Assert.Equal(New Byte() {&H45, 148, 255, 127}, stored)
     End Sub
 
     <Fact>

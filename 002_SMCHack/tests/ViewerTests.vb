@@ -19,8 +19,18 @@ Public Class ViewerTests
                 shown.Add(Paint(dlg, "PaintMap", 548, 548).GetPixel(20, 20).ToArgb())
                 CallPrivate(Ctl(dlg, "Button2"), "OnClick", EventArgs.Empty)
                 shown.Add(Paint(dlg, "PaintMap", 548, 548).GetPixel(20, 20).ToArgb())
+                ' Go takes text that is no number as 0, and "<" and ">" stay within the 512 maps.
+                Dim number As TextBox = Ctl(dlg, "LocNo_Text")
+                number.Text = "one"
+                CallPrivate(Ctl(dlg, "Button3"), "OnClick", EventArgs.Empty)
+                shown.Add(Paint(dlg, "PaintMap", 548, 548).GetPixel(20, 20).ToArgb())
+                number.Text = "9999"
+                CallPrivate(Ctl(dlg, "Button3"), "OnClick", EventArgs.Empty)
+                CallPrivate(Ctl(dlg, "Button2"), "OnClick", EventArgs.Empty)
+                Paint(dlg, "PaintMap", 548, 548)
+                shown.Add(CInt(number.Text))
             End Sub, "Quit_Button")
-        Assert.Equal({Green, Red}, shown)
+        Assert.Equal({Green, Red, Green, 511}, shown)
     End Sub
 
     <Fact>
