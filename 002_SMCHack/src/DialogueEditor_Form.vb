@@ -305,7 +305,6 @@ Public Class DialogueEditor_Form
             For b = c To 99
                 DialogueTemp(b) = &HFF
             Next
-            DialoguePreview_PictureBox.Refresh()
         Next
         DialoguePreview_PictureBox.Refresh()
     End Sub
