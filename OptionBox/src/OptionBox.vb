@@ -42,10 +42,10 @@ Partial Public Class OptionBox
     ''' </summary>
     Private Sub ControlArrayPanel_ControlAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.ControlEventArgs) Handles Me.ControlAdded
         If TypeOf e.Control Is RadioButton Or TypeOf e.Control Is CheckBox Then
-            AddHandler DirectCast(e.Control, Control).Click, AddressOf RadioClick
+            AddHandler e.Control.Click, AddressOf RadioClick
         ElseIf TypeOf e.Control Is TextBox Then
-            AddHandler DirectCast(e.Control, Control).TextChanged, AddressOf TextChange
-            AddHandler DirectCast(e.Control, Control).Leave, AddressOf TextLeave
+            AddHandler e.Control.TextChanged, AddressOf TextChange
+            AddHandler e.Control.Leave, AddressOf TextLeave
         End If
     End Sub
 
@@ -54,10 +54,10 @@ Partial Public Class OptionBox
     ''' </summary>
     Private Sub ControlArrayPanel_ControlRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.ControlEventArgs) Handles Me.ControlRemoved
         If TypeOf e.Control Is RadioButton Or TypeOf e.Control Is CheckBox Then
-            RemoveHandler DirectCast(e.Control, Control).Click, AddressOf RadioClick
+            RemoveHandler e.Control.Click, AddressOf RadioClick
         ElseIf TypeOf e.Control Is TextBox Then
-            RemoveHandler DirectCast(e.Control, Control).TextChanged, AddressOf TextChange
-            RemoveHandler DirectCast(e.Control, Control).Leave, AddressOf TextLeave
+            RemoveHandler e.Control.TextChanged, AddressOf TextChange
+            RemoveHandler e.Control.Leave, AddressOf TextLeave
         End If
     End Sub
     ''' <summary>

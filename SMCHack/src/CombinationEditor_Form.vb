@@ -174,7 +174,7 @@ Public Class CombinationEditor_Form
 
     Private Sub Enemy_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Group3_Combo.SelectionChangeCommitted, Group2_Combo.SelectionChangeCommitted, Group1_Combo.SelectionChangeCommitted
         Dim CurrentFormat As ComboBox = CType(sender, ComboBox)
-        CombinationCopy((CombinationNumber * 8) + CInt(CurrentFormat.Tag) + 1) = CByte(IIf(CType(CurrentFormat.SelectedIndex, Integer) = 224, 255, CurrentFormat.SelectedIndex))
+        CombinationCopy((CombinationNumber * 8) + CInt(CurrentFormat.Tag) + 1) = CByte(IIf(CurrentFormat.SelectedIndex = 224, 255, CurrentFormat.SelectedIndex))
         UpdateListEntry()
         Combination_PictureBox.Refresh()
     End Sub
@@ -258,7 +258,7 @@ Public Class CombinationEditor_Form
             ' counts the enemies placed over all three groups and picks the next byte of the
             ' position set; adding "= 0" would stack every group on the first slots.
             Dim CharY As Integer
-            For Subtiles = 0 To CInt(DecodeNumber(CombinationCopy, CombinationNumber * 8 + 4, 6 - (YFlipIndex * 2), 2)) - 1
+            For Subtiles = 0 To DecodeNumber(CombinationCopy, CombinationNumber * 8 + 4, 6 - (YFlipIndex * 2), 2) - 1
                 Dim TableNumber As Integer
                 ' Ids 224 and up, including 255 for empty, are not drawn and do not use a position
                 ' slot.

@@ -368,9 +368,9 @@ Partial Public Class EnemyEditor_Form
         End If
         ' The low nibble of the first graphics byte is the size index, and the size list has
         ' entries 0 to 16, so every nibble value fits.
-        EnemySize_Combo.SelectedIndex = CStr(EnemyGFXCopy(EnemyNumber * 4) Mod &H10)
+        EnemySize_Combo.SelectedIndex = EnemyGFXCopy(EnemyNumber * 4) Mod &H10
         ' Load Palette used
-        Palette_Combo.SelectedIndex = CStr(EnemyGFXCopy(EnemyNumber * 4 + 1))
+        Palette_Combo.SelectedIndex = EnemyGFXCopy(EnemyNumber * 4 + 1)
         ' Load Graphics pointer
         GFXPointerDec_Text.Text = Fnct.DecodeNumber(EnemyGFXCopy, EnemyNumber * 4 + 2, 16)
         GFXPointerHex_Text.Text = Hex(Fnct.DecodeNumber(EnemyGFXCopy, EnemyNumber * 4 + 2, 16))

@@ -5,8 +5,6 @@ Partial Public Class EnemyEditor_Form
     Inherits System.Windows.Forms.Form
 
 
-#Region " Stage 2 "
-
     Private Sub Palette_PictureBox_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Palette_PictureBox.Paint
         Dim Brush As New SolidBrush(Color.Empty)
         Dim Brush2 As New SolidBrush(Color.Black)
@@ -89,8 +87,6 @@ Partial Public Class EnemyEditor_Form
 
         EnemyGFXCopy(EnemyNumber * 4) = Value
     End Sub
-
-#End Region
 
 
 End Class

@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
 Partial Public Class ItemEditor_Form
     Inherits System.Windows.Forms.Form
     ''' <summary>

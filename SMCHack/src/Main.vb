@@ -232,7 +232,6 @@ Public Class Main
 
     Private Sub LoadRom(ByVal Filename As String)
         Dim TempFF4Rom() As Byte
-        Dim BitBucket(0) As Integer
         FileOpen(1, Filename, OpenMode.Binary)
         ' The file size is the only check on the file. A size of 1049088 is a headered image and
         ' 1048576 is a headerless one.
@@ -249,16 +248,13 @@ Public Class Main
                 JapROM = True
             Case Else
                 MsgBox("Please provide an official FF4 ROM (FF2 or FF4J)", MsgBoxStyle.Critical, "Wrong file, or invalid FF4 ROM")
-                ' FileClose takes a list of file numbers, so this closes file number 1.
-                BitBucket(0) = 1
-                FileClose(BitBucket)
+                FileClose(1)
                 ' Asks again for a file. The wrong file is not kept, and ROMFilename stays
                 ' unchanged.
                 File_Open(Nothing, Nothing)
                 Exit Sub
         End Select
-        BitBucket(0) = 1
-        FileClose(BitBucket)
+        FileClose(1)
         ROMFilename = Filename
         ' The font is rebuilt from the new image before both boxes repaint.
         ExtractFont()
@@ -270,7 +266,6 @@ Public Class Main
     ''' Writes in the same layout that was loaded, headered or headerless, according to JapROM.
     ''' </summary>
     Private Sub SaveRom(ByVal Filename As String)
-        Dim BitBucket(0) As Integer
         ' Binary mode keeps a longer old file's tail, so the old file goes first.
         IO.File.Delete(Filename)
         FileOpen(1, Filename, OpenMode.Binary)
@@ -281,8 +276,7 @@ Public Class Main
             Array.Copy(FF4Rom, 512, TempFF4Rom, 0, 1048576)
             FilePut(1, TempFF4Rom)
         End If
-        BitBucket(0) = 1
-        FileClose(BitBucket)
+        FileClose(1)
     End Sub
 
     ''' <summary>

@@ -89,7 +89,7 @@ Public Class PositionEditor_Form
                 'This for loop, iterates though the rows of tiles(the image is build line by line).
                 For HorLine As Integer = 0 To HorTiles - 1
                     'This subroutine draws an 8x8 tile.
-                    Fnct.DrawTile(FF4Rom, &H48200 + (Tile32x32Offset - &H8000) * 8 + HorLine * 24 + VerLine * HorTiles * 24, FF4Rom, &HE7000 + TileLayout * &H10, 3, e.Graphics, (CType(EnemyScreenXOffset, Integer) + (HorLine * (8))) + &H8, CType(EnemyScreenYOffset, Integer) + (VerLine * 8), 1, EnemyPalette, Color.Empty)
+                    Fnct.DrawTile(FF4Rom, &H48200 + (Tile32x32Offset - &H8000) * 8 + HorLine * 24 + VerLine * HorTiles * 24, FF4Rom, &HE7000 + TileLayout * &H10, 3, e.Graphics, (EnemyScreenXOffset + (HorLine * (8))) + &H8, EnemyScreenYOffset + (VerLine * 8), 1, EnemyPalette, Color.Empty)
                 Next
             Next
         Next
