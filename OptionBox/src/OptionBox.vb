@@ -40,7 +40,7 @@ Partial Public Class OptionBox
     ''' Only controls added directly to this box are wired; controls inside a nested container raise
     ''' nothing here.
     ''' </summary>
-    Private Sub ControlArrayPanel_ControlAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.ControlEventArgs) Handles Me.ControlAdded
+    Private Sub OptionBox_ControlAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.ControlEventArgs) Handles Me.ControlAdded
         If TypeOf e.Control Is RadioButton Or TypeOf e.Control Is CheckBox Then
             AddHandler e.Control.Click, AddressOf RadioClick
         ElseIf TypeOf e.Control Is TextBox Then
@@ -52,7 +52,7 @@ Partial Public Class OptionBox
     ''' <summary>
     ''' Unwires what ControlAdded wired, so a removed control stops raising this box's events.
     ''' </summary>
-    Private Sub ControlArrayPanel_ControlRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.ControlEventArgs) Handles Me.ControlRemoved
+    Private Sub OptionBox_ControlRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.ControlEventArgs) Handles Me.ControlRemoved
         If TypeOf e.Control Is RadioButton Or TypeOf e.Control Is CheckBox Then
             RemoveHandler e.Control.Click, AddressOf RadioClick
         ElseIf TypeOf e.Control Is TextBox Then

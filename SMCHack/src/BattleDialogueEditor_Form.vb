@@ -44,7 +44,7 @@ Public Class BattleDialogueEditor_Form
 
     Private Sub PaintDialogues(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles DialoguePreview_PictureBox.Paint
         Dim Cou1, Cou2, Cou3, Cou4 As Integer
-        Dim TempLen As Integer
+        Dim PhraseChar As Integer
 
         'Draw the textbar
         e.Graphics.FillRectangle(Brushes.DarkBlue, 0, 0, 207, 23)
@@ -83,9 +83,9 @@ Public Class BattleDialogueEditor_Form
                     Cou1 = 0
                     Do
                         ' Each phrase is a 6-byte entry chosen by the byte after the 4.
-                        TempLen = FF4Rom(&H7A910 + (BattleDialogueDataCopy(Cou2 + 1) * 6) + Cou3)
-                        e.Graphics.DrawImage(FF4Font(TempLen), (Cou4 + Cou3) * 8, 8)
-                        If Not TempLen = &HFF Then
+                        PhraseChar = FF4Rom(&H7A910 + (BattleDialogueDataCopy(Cou2 + 1) * 6) + Cou3)
+                        e.Graphics.DrawImage(FF4Font(PhraseChar), (Cou4 + Cou3) * 8, 8)
+                        If Not PhraseChar = &HFF Then
                             Cou1 = 0
                         Else
                             Cou1 += 1

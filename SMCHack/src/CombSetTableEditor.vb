@@ -84,7 +84,7 @@ Public Class CombSetTableEditor
         Array.Copy(CombinationSetCopy, 0, FF4Rom, 477590, 768)
     End Sub
 
-    Private Sub UndoEnemyChanges(ByVal sender As Object, ByVal e As System.EventArgs) Handles UndoSet_Button.Click
+    Private Sub UndoSetChanges(ByVal sender As Object, ByVal e As System.EventArgs) Handles UndoSet_Button.Click
         ' This reads the image, so after Apply it restores the applied values, not those present
         ' when the dialog opened.
         Array.Copy(FF4Rom, 477590 + CombinationSetNumber * 8, CombinationSetCopy, CombinationSetNumber * 8, 8)

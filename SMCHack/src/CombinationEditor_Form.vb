@@ -143,7 +143,7 @@ Public Class CombinationEditor_Form
     Private Sub EnemyNumber_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Group1_Text.Leave, Group2_Text.Leave, Group3_Text.Leave
         Dim CurrentText As TextBox = CType(sender, TextBox), Index As Integer, SplitVal As Integer = VerifyNumber(CurrentText.Text, 3)
         Dim TotalGroups As Integer
-        Dim RandomGroups As Integer
+        Dim OtherGroups As Integer
         Dim EnemyNumber() As TextBox = {Group1_Text, Group2_Text, Group3_Text}
         For Index = 0 To 2
             If CurrentText.Tag = CObj(Index) Then
@@ -158,10 +158,10 @@ Public Class CombinationEditor_Form
         If TotalGroups > 8 Then
             For Index = 0 To 2
                 If Not (CurrentText.Tag = CObj(Index)) Then
-                    RandomGroups += Val(EnemyNumber(Index).Text)
+                    OtherGroups += Val(EnemyNumber(Index).Text)
                 End If
             Next
-            SplitVal = 8 - RandomGroups
+            SplitVal = 8 - OtherGroups
         End If
         ' Each group count is a 2-bit field of byte 4: group 1 in bits 6-7, group 2 in bits 4-5,
         ' group 3 in bits 2-3. The mask clears only the edited field, e.g. Tag 1 gives 255 - 4*12
@@ -173,8 +173,8 @@ Public Class CombinationEditor_Form
     End Sub
 
     Private Sub Enemy_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Group3_Combo.SelectionChangeCommitted, Group2_Combo.SelectionChangeCommitted, Group1_Combo.SelectionChangeCommitted
-        Dim CurrentFormat As ComboBox = CType(sender, ComboBox)
-        CombinationCopy((CombinationNumber * 8) + CInt(CurrentFormat.Tag) + 1) = CByte(IIf(CurrentFormat.SelectedIndex = 224, 255, CurrentFormat.SelectedIndex))
+        Dim CurrentCombo As ComboBox = CType(sender, ComboBox)
+        CombinationCopy((CombinationNumber * 8) + CInt(CurrentCombo.Tag) + 1) = CByte(IIf(CurrentCombo.SelectedIndex = 224, 255, CurrentCombo.SelectedIndex))
         UpdateListEntry()
         Combination_PictureBox.Refresh()
     End Sub
@@ -252,28 +252,28 @@ Public Class CombinationEditor_Form
     End Sub
 
     Private Sub Combination_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Combination_PictureBox.Paint
-        Dim Subtiles, X, Y, YFlipIndex As Integer
-        For YFlipIndex = 0 To 2
-            ' CharY has no initializer, so VB keeps its value across passes of the outer loop. It
-            ' counts the enemies placed over all three groups and picks the next byte of the
-            ' position set; adding "= 0" would stack every group on the first slots.
-            Dim CharY As Integer
-            For Subtiles = 0 To DecodeNumber(CombinationCopy, CombinationNumber * 8 + 4, 6 - (YFlipIndex * 2), 2) - 1
-                Dim TableNumber As Integer
+        Dim EnemyIndex, X, Y, GroupIndex As Integer
+        For GroupIndex = 0 To 2
+            ' PositionSlot has no initializer, so VB keeps its value across passes of the outer
+            ' loop. It counts the enemies placed over all three groups and picks the next byte of
+            ' the position set; adding "= 0" would stack every group on the first slots.
+            Dim PositionSlot As Integer
+            For EnemyIndex = 0 To DecodeNumber(CombinationCopy, CombinationNumber * 8 + 4, 6 - (GroupIndex * 2), 2) - 1
+                Dim SizeIndex As Integer
                 ' Ids 224 and up, including 255 for empty, are not drawn and do not use a position
                 ' slot.
-                If CombinationCopy((CombinationNumber * 8) + YFlipIndex + 1) < 224 Then
-                    TableNumber = DecodeNumber(Main.FF4Rom, 510976 + (CombinationCopy(CombinationNumber * 8 + YFlipIndex + 1) * 4), 4)
+                If CombinationCopy((CombinationNumber * 8) + GroupIndex + 1) < 224 Then
+                    SizeIndex = DecodeNumber(Main.FF4Rom, 510976 + (CombinationCopy(CombinationNumber * 8 + GroupIndex + 1) * 4), 4)
                     Dim TilePal, TileOffset As Integer
-                    TilePal = DecodeNumber(Main.FF4Rom, (510976 + (CombinationCopy(CombinationNumber * 8 + YFlipIndex + 1) * 4)) + 1, 8)
-                    TileOffset = DecodeNumber(Main.FF4Rom, (510976 + (CombinationCopy(CombinationNumber * 8 + YFlipIndex + 1) * 4)) + 2, 16)
+                    TilePal = DecodeNumber(Main.FF4Rom, (510976 + (CombinationCopy(CombinationNumber * 8 + GroupIndex + 1) * 4)) + 1, 8)
+                    TileOffset = DecodeNumber(Main.FF4Rom, (510976 + (CombinationCopy(CombinationNumber * 8 + GroupIndex + 1) * 4)) + 2, 16)
                     Dim Width, Height As Object
-                    Width = DecodeNumber(Main.FF4Rom, 459102 + (TableNumber * 2), 4)
-                    Height = DecodeNumber(Main.FF4Rom, (459102 + (TableNumber * 2)) + 1, 4)
+                    Width = DecodeNumber(Main.FF4Rom, 459102 + (SizeIndex * 2), 4)
+                    Height = DecodeNumber(Main.FF4Rom, (459102 + (SizeIndex * 2)) + 1, 4)
                     Dim BackColor As Color
                     BackColor = GetColor(Main.FF4Rom, 946176 + (TilePal * 16), 255)
-                    Dim StartingX As Integer = DecodeNumber(Main.FF4Rom, 463360 + (CInt(CombinationCopy(CombinationNumber * 8 + 5)) * 8) + CharY, 4, 4) * 8
-                    Dim StartingY As Integer = DecodeNumber(Main.FF4Rom, 463360 + (CInt(CombinationCopy(CombinationNumber * 8 + 5)) * 8) + CharY, 4) * 8
+                    Dim StartingX As Integer = DecodeNumber(Main.FF4Rom, 463360 + (CInt(CombinationCopy(CombinationNumber * 8 + 5)) * 8) + PositionSlot, 4, 4) * 8
+                    Dim StartingY As Integer = DecodeNumber(Main.FF4Rom, 463360 + (CInt(CombinationCopy(CombinationNumber * 8 + 5)) * 8) + PositionSlot, 4) * 8
                     For Y = 0 To Height - 1
                         For X = 0 To Width - 1
                             ' Tiles are stored row by row, Width tiles per row, 24 bytes each (8x8
@@ -281,10 +281,10 @@ Public Class CombinationEditor_Form
                             DrawTile(Main.FF4Rom, 295424 + (((TileOffset - 32768) * 8) + (X * 24)) + ((Y * Width) * 24), Main.FF4Rom, 946176 + (TilePal * 16), 3, e.Graphics, (StartingX + (X * 8)) + 8, StartingY + (Y * 8), 1, BackColor, Color.Empty)
                         Next
                     Next Y
-                    CharY += 1
+                    PositionSlot += 1
                 End If
-            Next Subtiles
-        Next YFlipIndex
+            Next EnemyIndex
+        Next GroupIndex
     End Sub
 
 #End Region
@@ -295,7 +295,7 @@ Public Class CombinationEditor_Form
         Array.Copy(CombinationCopy, 0, Main.FF4Rom, 459264, 4096)
     End Sub
 
-    Private Sub UndoEnemyChanges(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoCombination_Button.Click
+    Private Sub UndoCombinationChanges(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoCombination_Button.Click
         ' Only this record's 8 bytes are reloaded; edits to other records stay.
         Array.Copy(Main.FF4Rom, 459264 + (CombinationNumber * 8), CombinationCopy, (CombinationNumber * 8), 8)
         UpdateForm()

@@ -313,7 +313,7 @@ Public Class DialogueEditor_Form
         DialoguePreview_PictureBox.Refresh()
     End Sub
 
-    Private Sub Button451_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Moves dialoffset past the next 0 terminator in bank 2, so it ends on the first byte of
         ' the following message; after the end of the bank it starts again at the first.
         While Dialogue2DataCopy(dialoffset) <> 0

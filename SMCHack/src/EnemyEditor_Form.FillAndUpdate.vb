@@ -5,19 +5,19 @@ Partial Public Class EnemyEditor_Form
     Private Sub DrawEnemies()
         Dim EnemyNum As Integer
         Dim Palette As Integer
-        Dim VRAMAddress As Integer
+        Dim SizeIndex As Integer
         Dim GraphicsPointer As Integer
         Dim ColorList As Color
         Dim MyX, MyY As Integer
         ' Only enemy 121 is rendered and saved.
         For EnemyNum = 121 To 121
-            VRAMAddress = Fnct.DecodeNumber(EnemyGFXCopy, EnemyNum * 4, 4)
+            SizeIndex = Fnct.DecodeNumber(EnemyGFXCopy, EnemyNum * 4, 4)
             Palette = Fnct.DecodeNumber(EnemyGFXCopy, EnemyNum * 4 + 1, 8)
             GraphicsPointer = Fnct.DecodeNumber(EnemyGFXCopy, EnemyNum * 4 + 2, 16)
             ' The size value indexes a table of 2-byte entries holding width and height in 8-pixel
             ' tiles.
-            MyX = Fnct.DecodeNumber(FF4Rom, &H7015E + VRAMAddress * 2, 4)
-            MyY = Fnct.DecodeNumber(FF4Rom, &H7015E + VRAMAddress * 2 + 1, 4)
+            MyX = Fnct.DecodeNumber(FF4Rom, &H7015E + SizeIndex * 2, 4)
+            MyY = Fnct.DecodeNumber(FF4Rom, &H7015E + SizeIndex * 2 + 1, 4)
             ' Each palette is 16 bytes: 8 colors of 2 bytes, which matches the 3bps tiles.
             ColorList = Fnct.GetColor(FF4Rom, &HE7000 + Palette * &H10, 255)
             EnemyPic(EnemyNum) = New Bitmap(MyX * 8, MyY * 8)

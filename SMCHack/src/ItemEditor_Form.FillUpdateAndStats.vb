@@ -10,7 +10,7 @@ Partial Public Class ItemEditor_Form
         Name_PictureBox.BackColor = GetColor(FF4Rom, 428498, 255)
         EffectType_Combo.BackColor = GetColor(FF4Rom, 428498, 255)
 
-        Dim I As Integer, K As Integer, cntrl As Control, box As CheckBox, name As String, popertyBox As CheckBox, Index As Integer
+        Dim I As Integer, K As Integer, cntrl As Control, box As CheckBox, name As String, propertyBox As CheckBox, Index As Integer
         Item_List.Items.Clear()
         For I = 0 To 255
             ' Names are 9 bytes each, and the list index equals the item number, which
@@ -59,14 +59,14 @@ Partial Public Class ItemEditor_Form
 
         For Each cntrl In Properties_OptionBox.Controls
             If TypeOf cntrl Is CheckBox Then
-                popertyBox = CType(cntrl, CheckBox)
-                If popertyBox.Tag >= 8 Then
+                propertyBox = CType(cntrl, CheckBox)
+                If propertyBox.Tag >= 8 Then
                     ' The pointer slot is (15 - Tag) for tags 8 to 15 and (31 - Tag) for tags 16
                     ' to 23, so each group of eight runs in reverse. Slots are 16-bit, hence the *
                     ' 2. For example, Tag 8 reads slot 7 at 505358. Tags below 8 keep their
                     ' designer text.
-                    Index = DecodeNumber(FF4Rom, 505344 + ((15 - popertyBox.Tag) + (((popertyBox.Tag - 8) \ 8) * 16)) * 2, 16)
-                    popertyBox.Text = DecodeName(FF4Rom, 459264 + Index, False)
+                    Index = DecodeNumber(FF4Rom, 505344 + ((15 - propertyBox.Tag) + (((propertyBox.Tag - 8) \ 8) * 16)) * 2, 16)
+                    propertyBox.Text = DecodeName(FF4Rom, 459264 + Index, False)
                 End If
             End If
         Next cntrl

@@ -88,14 +88,14 @@ Public Class Main
                         ' Map records are 13 bytes long, and byte 11 is the name index. Values of
                         ' &H80 and above have no name.
                         Dim MapNum As Integer = FF4Rom(695940 + FF4Rom(689408 + EventPtr(i) + j * 5 + 2) * 13 + 11)
-                        Dim String2 As String
+                        Dim MapNameText As String
                         If MapNum >= &H80 Then MapNum = -1
                         If MapNum <> -1 Then
-                            String2 = MapName(MapNum)
+                            MapNameText = MapName(MapNum)
                         Else
-                            String2 = "--"
+                            MapNameText = "--"
                         End If
-                        Debug.Write("Load Map $" & Fnct.ToHex(FF4Rom(689408 + EventPtr(i) + j * 5 + 2), 2) & " (" & String2 & ") @")
+                        Debug.Write("Load Map $" & Fnct.ToHex(FF4Rom(689408 + EventPtr(i) + j * 5 + 2), 2) & " (" & MapNameText & ") @")
                         ' For destinations up to 251 only the low 7 bits of each coordinate are
                         ' shown. Higher destinations show the full bytes.
                         If FF4Rom(689408 + EventPtr(i) + j * 5 + 2) <= 251 Then

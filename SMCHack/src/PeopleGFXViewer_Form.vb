@@ -42,12 +42,12 @@ Public Class PeopleGFXViewer_Form
 
         Portrait_List.Items.Clear()
 
-        Dim Zeh As Integer
+        Dim i As Integer
 
-        For Zeh = 0 To 13
+        For i = 0 To 13
             ' Names are 7-byte entries starting at 502116, so hero 3 reads from 502137. List index
             ' equals portrait number, which the Paint handler relies on.
-            Portrait_List.Items.Add(Format(Zeh, "00") & ": " & Fnct.DecodeName(Main.FF4Rom, 502116 + Zeh * 7, 7))
+            Portrait_List.Items.Add(Format(i, "00") & ": " & Fnct.DecodeName(Main.FF4Rom, 502116 + i * 7, 7))
         Next
 
         ' Entries 14 to 16 have no name in that table, so their labels are fixed. Keep them in
@@ -61,10 +61,10 @@ Public Class PeopleGFXViewer_Form
 
         BattlePic_List.Items.Clear()
 
-        Dim Zeh As Integer
+        Dim i As Integer
 
-        For Zeh = 0 To 13
-            BattlePic_List.Items.Add(Format(Zeh, "00") & ": " & Fnct.DecodeName(Main.FF4Rom, 502116 + Zeh * 7, 7))
+        For i = 0 To 13
+            BattlePic_List.Items.Add(Format(i, "00") & ": " & Fnct.DecodeName(Main.FF4Rom, 502116 + i * 7, 7))
         Next
 
         ' Battle picture 14 is drawn with the hero layouts, while 15 and 16 have their own tables
@@ -191,11 +191,11 @@ Public Class PeopleGFXViewer_Form
 
         CharPalette_Combo.Items.Clear()
 
-        Dim Zeh As Integer
+        Dim i As Integer
 
         ' There are four character palettes for sprites 0 to 16.
-        For Zeh = 0 To 3
-            CharPalette_Combo.Items.Add("Char Pal. #" & CStr(Zeh))
+        For i = 0 To 3
+            CharPalette_Combo.Items.Add("Char Pal. #" & CStr(i))
         Next
 
         CharPalette_Combo.SelectedIndex = 0
@@ -203,8 +203,8 @@ Public Class PeopleGFXViewer_Form
         MiscPalette_Combo.Items.Clear()
 
         ' There are 24 misc palettes for sprites 17 to 106.
-        For Zeh = 0 To 23
-            MiscPalette_Combo.Items.Add("Misc Pal. #" & Format(Zeh, "00"))
+        For i = 0 To 23
+            MiscPalette_Combo.Items.Add("Misc Pal. #" & Format(i, "00"))
         Next
 
         MiscPalette_Combo.SelectedIndex = 0
@@ -390,7 +390,7 @@ Public Class PeopleGFXViewer_Form
         End If
 
     End Sub
-    Private Sub BattlePc_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles BattlePic_PictureBox.Paint
+    Private Sub BattlePic_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles BattlePic_PictureBox.Paint
 
         Dim i As Integer
         Dim PColor As Color
@@ -805,7 +805,7 @@ Public Class PeopleGFXViewer_Form
                                 GetTileNumber = 62
                         End Select
                 End Select
-            ' Golbez's numbers are relative to his own base in BattlePc_Paint and restart at 0.
+            ' Golbez's numbers are relative to his own base in BattlePic_Paint and restart at 0.
             ' His action index follows his six-entry list in UpdateActionList, not the hero
             ' numbering.
             Case Is = 15 'Golbez
@@ -1090,96 +1090,96 @@ Public Class PeopleGFXViewer_Form
     ''' Gives pn * 4 + index for pn 0 to 7 and index 0 to 3. This is the same table as
     ''' GetPosTileNumber, but the position is passed in rather than read from PositionNumber.
     ''' </summary>
-    Private Function Geber(ByVal index As Integer, ByVal pn As Integer)
+    Private Function GetPosTileNumberFor(ByVal index As Integer, ByVal pn As Integer)
 
         Select Case pn
             Case Is = 0
                 Select Case index
                     Case Is = 0
-                        Geber = 0
+                        GetPosTileNumberFor = 0
                     Case Is = 1
-                        Geber = 1
+                        GetPosTileNumberFor = 1
                     Case Is = 2
-                        Geber = 2
+                        GetPosTileNumberFor = 2
                     Case Is = 3
-                        Geber = 3
+                        GetPosTileNumberFor = 3
                 End Select
             Case Is = 1
                 Select Case index
                     Case Is = 0
-                        Geber = 4
+                        GetPosTileNumberFor = 4
                     Case Is = 1
-                        Geber = 5
+                        GetPosTileNumberFor = 5
                     Case Is = 2
-                        Geber = 6
+                        GetPosTileNumberFor = 6
                     Case Is = 3
-                        Geber = 7
+                        GetPosTileNumberFor = 7
                 End Select
             Case Is = 2
                 Select Case index
                     Case Is = 0
-                        Geber = 8
+                        GetPosTileNumberFor = 8
                     Case Is = 1
-                        Geber = 9
+                        GetPosTileNumberFor = 9
                     Case Is = 2
-                        Geber = 10
+                        GetPosTileNumberFor = 10
                     Case Is = 3
-                        Geber = 11
+                        GetPosTileNumberFor = 11
                 End Select
             Case Is = 3
                 Select Case index
                     Case Is = 0
-                        Geber = 12
+                        GetPosTileNumberFor = 12
                     Case Is = 1
-                        Geber = 13
+                        GetPosTileNumberFor = 13
                     Case Is = 2
-                        Geber = 14
+                        GetPosTileNumberFor = 14
                     Case Is = 3
-                        Geber = 15
+                        GetPosTileNumberFor = 15
                 End Select
             Case Is = 4
                 Select Case index
                     Case Is = 0
-                        Geber = 16
+                        GetPosTileNumberFor = 16
                     Case Is = 1
-                        Geber = 17
+                        GetPosTileNumberFor = 17
                     Case Is = 2
-                        Geber = 18
+                        GetPosTileNumberFor = 18
                     Case Is = 3
-                        Geber = 19
+                        GetPosTileNumberFor = 19
                 End Select
             Case Is = 5
                 Select Case index
                     Case Is = 0
-                        Geber = 20
+                        GetPosTileNumberFor = 20
                     Case Is = 1
-                        Geber = 21
+                        GetPosTileNumberFor = 21
                     Case Is = 2
-                        Geber = 22
+                        GetPosTileNumberFor = 22
                     Case Is = 3
-                        Geber = 23
+                        GetPosTileNumberFor = 23
                 End Select
             Case Is = 6
                 Select Case index
                     Case Is = 0
-                        Geber = 24
+                        GetPosTileNumberFor = 24
                     Case Is = 1
-                        Geber = 25
+                        GetPosTileNumberFor = 25
                     Case Is = 2
-                        Geber = 26
+                        GetPosTileNumberFor = 26
                     Case Is = 3
-                        Geber = 27
+                        GetPosTileNumberFor = 27
                 End Select
             Case Is = 7
                 Select Case index
                     Case Is = 0
-                        Geber = 28
+                        GetPosTileNumberFor = 28
                     Case Is = 1
-                        Geber = 29
+                        GetPosTileNumberFor = 29
                     Case Is = 2
-                        Geber = 30
+                        GetPosTileNumberFor = 30
                     Case Is = 3
-                        Geber = 31
+                        GetPosTileNumberFor = 31
                 End Select
         End Select
 

@@ -67,7 +67,7 @@ Public Class PositionEditor_Form
     End Sub
     '------------------------------------------------------------------------------
     Private Sub BattleSimulation_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Position_PictureBox.Paint
-        Dim Tile32x32Offset, TileLayout, EnemyTiles As Integer
+        Dim GraphicsPointer, PaletteNumber, SizeIndex As Integer
         Dim HorTiles, VerTiles As Object
         Dim EnemyPalette As Color
         Dim EnemyScreenXOffset, EnemyScreenYOffset As Integer
@@ -75,12 +75,12 @@ Public Class PositionEditor_Form
 
         ' Slots are drawn from 7 down to 0, so slot 0 ends up on top.
         For iLayout As Integer = 7 To 0 Step -1
-            EnemyTiles = Fnct.DecodeNumber(FF4Rom, &H7CC00 + iEnemyCount * 4, 4)
-            TileLayout = Fnct.DecodeNumber(FF4Rom, &H7CC00 + iEnemyCount * 4 + 1, 8)
-            Tile32x32Offset = Fnct.DecodeNumber(FF4Rom, &H7CC00 + iEnemyCount * 4 + 2, 16)
-            HorTiles = Fnct.DecodeNumber(FF4Rom, &H7015E + EnemyTiles * 2, 4)
-            VerTiles = Fnct.DecodeNumber(FF4Rom, &H7015E + EnemyTiles * 2 + 1, 4)
-            EnemyPalette = Fnct.GetColor(FF4Rom, &HE7000 + TileLayout * &H10, &HFF)
+            SizeIndex = Fnct.DecodeNumber(FF4Rom, &H7CC00 + iEnemyCount * 4, 4)
+            PaletteNumber = Fnct.DecodeNumber(FF4Rom, &H7CC00 + iEnemyCount * 4 + 1, 8)
+            GraphicsPointer = Fnct.DecodeNumber(FF4Rom, &H7CC00 + iEnemyCount * 4 + 2, 16)
+            HorTiles = Fnct.DecodeNumber(FF4Rom, &H7015E + SizeIndex * 2, 4)
+            VerTiles = Fnct.DecodeNumber(FF4Rom, &H7015E + SizeIndex * 2 + 1, 4)
+            EnemyPalette = Fnct.GetColor(FF4Rom, &HE7000 + PaletteNumber * &H10, &HFF)
 
             'This for loop, iterates though the 24 bit 8x8 tiles that make up the enemy
             EnemyScreenXOffset = ((PositionCopy(PositionNumber * 8 + iLayout) >> 4) And &HF) * 8
@@ -89,7 +89,7 @@ Public Class PositionEditor_Form
                 'This for loop, iterates though the rows of tiles(the image is build line by line).
                 For HorLine As Integer = 0 To HorTiles - 1
                     'This subroutine draws an 8x8 tile.
-                    Fnct.DrawTile(FF4Rom, &H48200 + (Tile32x32Offset - &H8000) * 8 + HorLine * 24 + VerLine * HorTiles * 24, FF4Rom, &HE7000 + TileLayout * &H10, 3, e.Graphics, (EnemyScreenXOffset + (HorLine * (8))) + &H8, EnemyScreenYOffset + (VerLine * 8), 1, EnemyPalette, Color.Empty)
+                    Fnct.DrawTile(FF4Rom, &H48200 + (GraphicsPointer - &H8000) * 8 + HorLine * 24 + VerLine * HorTiles * 24, FF4Rom, &HE7000 + PaletteNumber * &H10, 3, e.Graphics, (EnemyScreenXOffset + (HorLine * (8))) + &H8, EnemyScreenYOffset + (VerLine * 8), 1, EnemyPalette, Color.Empty)
                 Next
             Next
         Next

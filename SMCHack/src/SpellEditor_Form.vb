@@ -38,7 +38,7 @@ Public Class SpellEditor_Form
 
         'FILL LISTS AND UPDATE FORM
         FillLists()
-        ' Raises SelectedIndexChanged, which runs Item_Changed and then UpdateForm for entry 0.
+        ' Raises SelectedIndexChanged, which runs Spell_Changed and then UpdateForm for entry 0.
         Spell_List.SelectedIndex = 0    'Executes 'UpdateForm()'
 
     End Sub
@@ -221,7 +221,7 @@ Public Class SpellEditor_Form
 
     End Sub
 
-    Private Sub Item_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Spell_List.SelectedIndexChanged
+    Private Sub Spell_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Spell_List.SelectedIndexChanged
         ' Items.Clear in FillLists drops the selection to -1 and raises this event, so -1 has to
         ' be ignored. Setting SelectedIndex again afterwards reloads the form.
         If Spell_List.SelectedIndex <> -1 Then
@@ -232,26 +232,26 @@ Public Class SpellEditor_Form
 
     End Sub
     Private Sub Name_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Name_Text.Leave
-        Dim Temp2 As String
+        Dim NewName As String
         Dim Data() As Byte
         Select Case SpellNumber
 
             Case 0 To 71
-                Temp2 = VerifyString(Name_Text.Text, 6)
-                Name_Text.Text = Temp2
+                NewName = VerifyString(Name_Text.Text, 6)
+                Name_Text.Text = NewName
 
                 ReDim Data(6 - 1)
-                Data = EncodeName(Temp2, 6)
+                Data = EncodeName(NewName, 6)
 
                 Array.Copy(Data, 0, SpellNameCopy, SpellNumber * 6, 6)
                 Name_PictureBox.Refresh()
 
             Case 72 To 191
-                Temp2 = VerifyString(Name_Text.Text, 8)
-                Name_Text.Text = Temp2
+                NewName = VerifyString(Name_Text.Text, 8)
+                Name_Text.Text = NewName
 
                 ReDim Data(8 - 1)
-                Data = EncodeName(Temp2, 8)
+                Data = EncodeName(NewName, 8)
 
                 Array.Copy(Data, 0, AttackNameCopy, (SpellNumber - 72) * 8, 8)
                 Name_PictureBox.Refresh()

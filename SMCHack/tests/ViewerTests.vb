@@ -85,7 +85,7 @@ Public Class ViewerTests
                 shown.Add(Paint(dlg, "Portrait_Paint", 64, 64).GetPixel(1, 1).ToArgb())
                 Ctl(dlg, "BattlePic_List").SelectedIndex = 1
                 Ctl(dlg, "Action_List").SelectedIndex = 1
-                shown.Add(Paint(dlg, "BattlePc_Paint", 48, 48).GetPixel(17, 1).ToArgb())
+                shown.Add(Paint(dlg, "BattlePic_Paint", 48, 48).GetPixel(17, 1).ToArgb())
                 Ctl(dlg, "OverworldPic_List").SelectedIndex = 20
                 Ctl(dlg, "Position_List").SelectedIndex = 2
                 Ctl(dlg, "MiscPalette_Combo").SelectedIndex = 5
