@@ -94,7 +94,7 @@ Public Class DialogueEditor_Form
         Dim x, y As Integer
         Dim n, dataoffset As Integer
         Dim DialogueData() As Byte
-        Dim WindowName As Byte
+        Dim CharCode As Byte
         Dim Letter, Blanks As Integer
 
         'Choose what type of dialogue we are editing
@@ -201,8 +201,8 @@ Public Class DialogueEditor_Form
 
         'This loop paints a window to the screen
         While DialogueData(dataoffset) <> 0
-            WindowName = DialogueData(dataoffset)
-            Select Case WindowName
+            CharCode = DialogueData(dataoffset)
+            Select Case CharCode
                 Case 10 To 137, 192 To 201, 255
                     e.Graphics.DrawImage(FF4Font(DialogueData(dataoffset)), ox * 8, oy * 8)
                     ox = ox + 1

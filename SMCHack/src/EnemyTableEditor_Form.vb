@@ -265,8 +265,6 @@ Public Class EnemyTableEditor_Form
                 Next
             Next
         Else
-            Dim EquippingInfoDisplacement As Byte
-
             For j = 0 To 3
                 ItemNumber = DecodeNumber(ItemsDroppedCopy, e.Index * 4 + j, 8)
                 ' In this branch the first byte is drawn unchanged, bytes 1 to 7 go through the
@@ -330,7 +328,7 @@ Public Class EnemyTableEditor_Form
      Item3_Combo.DrawItem, Item4_Combo.DrawItem
         e.DrawBackground()
 
-        Dim i As Integer, EquippingInfoDisplacement As Byte
+        Dim i As Integer
 
         For i = 0 To 2
             ' Paint the <ItemNumber> : prefix.

@@ -112,7 +112,7 @@ Public Class Fnct
 
         'This version converts DTE groups, depending on the value of UseDTETable bool. See note above.
 
-        Dim I, J As Integer
+        Dim I As Integer
         Dim EncodedChar As Integer
         Dim str As String
         ' No length limit: reading stops only at a 00h byte, so the data must contain one before

@@ -92,7 +92,7 @@ Partial Public Class ItemEditor_Form
     Private Sub Validate_Abilities(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Validate_Button.Click
         Dim OptionCombo As ComboBox
         Dim StatBonus, ResistBonus As Integer
-        Dim MaxResist, MinResist As Integer
+        Dim MaxResist As Integer
         For Each Option_Opt As Control In AbilityBonus_OptionBox.Controls
             If TypeOf Option_Opt Is ComboBox Then
                 OptionCombo = CType(Option_Opt, ComboBox)
