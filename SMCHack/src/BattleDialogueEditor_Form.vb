@@ -19,15 +19,15 @@ Public Class BattleDialogueEditor_Form
     End Sub
 
     Private Sub FillLists()
-        Dim Cou1 As Integer
+        Dim i As Integer
 
         Dialogue_List.Items.Clear()
 
-        For Cou1 = 0 To 185
+        For i = 0 To 185
             ' Subtracting &HF374 turns a stored pointer into an index in BattleDialogueDataCopy,
             ' e.g. &HF380 gives 12.
-            Dialogue_List.Items.Add(Format(Cou1, "000") + ": " + _
-             DecodeName(BattleDialogueDataCopy, DecodeNumber(BattleDialoguePtrCopy, Cou1 * 2, 16) - &HF374, True))
+            Dialogue_List.Items.Add(Format(i, "000") + ": " + _
+             DecodeName(BattleDialogueDataCopy, DecodeNumber(BattleDialoguePtrCopy, i * 2, 16) - &HF374, True))
         Next
     End Sub
 
@@ -43,14 +43,14 @@ Public Class BattleDialogueEditor_Form
     End Sub
 
     Private Sub PaintDialogues(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles DialoguePreview_PictureBox.Paint
-        Dim Cou1, Cou2, Cou3, Cou4 As Integer
-        Dim PhraseChar As Integer
+        Dim x, Blanks, DataOffset, Column As Integer
+        Dim Letter As Integer
 
         'Draw the textbar
         e.Graphics.FillRectangle(Brushes.DarkBlue, 0, 0, 207, 23)
-        For Cou1 = 1 To 24
-            e.Graphics.DrawImage(FF4Font(248), Cou1 * 8, 0)
-            e.Graphics.DrawImage(FF4Font(253), Cou1 * 8, 16)
+        For x = 1 To 24
+            e.Graphics.DrawImage(FF4Font(248), x * 8, 0)
+            e.Graphics.DrawImage(FF4Font(253), x * 8, 16)
         Next
         e.Graphics.DrawImage(FF4Font(250), 0, 8)
         e.Graphics.DrawImage(FF4Font(251), 200, 8)
@@ -60,49 +60,49 @@ Public Class BattleDialogueEditor_Form
         e.Graphics.DrawImage(FF4Font(254), 200, 16)
 
         'Get the pointer
-        Cou2 = DecodeNumber(BattleDialoguePtrCopy, CInt(Dialogue_List.SelectedIndex * 2), 16) - &HF374
+        DataOffset = DecodeNumber(BattleDialoguePtrCopy, CInt(Dialogue_List.SelectedIndex * 2), 16) - &HF374
 
         'Finally draw the text
-        Cou4 = 1
-        Do Until BattleDialogueDataCopy(Cou2) = 0
-            Select Case BattleDialogueDataCopy(Cou2)
+        Column = 1
+        Do Until BattleDialogueDataCopy(DataOffset) = 0
+            Select Case BattleDialogueDataCopy(DataOffset)
                 Case 10 To 137, 192 To 201, 255
                     'Single character is drawn
-                    e.Graphics.DrawImage(FF4Font(BattleDialogueDataCopy(Cou2)), Cou4 * 8, 8)
-                    ' Cou4 counts 8-pixel columns and starts at 1 to clear the left border tile.
-                    Cou4 += 1
-                    Cou2 += 1
+                    e.Graphics.DrawImage(FF4Font(BattleDialogueDataCopy(DataOffset)), Column * 8, 8)
+                    ' Column counts 8-pixel columns and starts at 1 to clear the left border tile.
+                    Column += 1
+                    DataOffset += 1
                 Case 138 To 191, 202 To 254
                     'Word is drawn
-                    e.Graphics.DrawImage(FF4Font(FF4Rom(&H99900 + ((BattleDialogueDataCopy(Cou2) - 128) * 2))), (Cou4) * 8, 8)
-                    e.Graphics.DrawImage(FF4Font(FF4Rom(&H99900 + ((BattleDialogueDataCopy(Cou2) - 128) * 2) + 1)), (Cou4 + 1) * 8, 8)
-                    Cou4 += 2
-                    Cou2 += 1
+                    e.Graphics.DrawImage(FF4Font(FF4Rom(&H99900 + ((BattleDialogueDataCopy(DataOffset) - 128) * 2))), (Column) * 8, 8)
+                    e.Graphics.DrawImage(FF4Font(FF4Rom(&H99900 + ((BattleDialogueDataCopy(DataOffset) - 128) * 2) + 1)), (Column + 1) * 8, 8)
+                    Column += 2
+                    DataOffset += 1
                 Case 4
-                    Cou3 = 0
-                    Cou1 = 0
+                    x = 0
+                    Blanks = 0
                     Do
                         ' Each phrase is a 6-byte entry chosen by the byte after the 4.
-                        PhraseChar = FF4Rom(&H7A910 + (BattleDialogueDataCopy(Cou2 + 1) * 6) + Cou3)
-                        e.Graphics.DrawImage(FF4Font(PhraseChar), (Cou4 + Cou3) * 8, 8)
-                        If Not PhraseChar = &HFF Then
-                            Cou1 = 0
+                        Letter = FF4Rom(&H7A910 + (BattleDialogueDataCopy(DataOffset + 1) * 6) + x)
+                        e.Graphics.DrawImage(FF4Font(Letter), (Column + x) * 8, 8)
+                        If Not Letter = &HFF Then
+                            Blanks = 0
                         Else
-                            Cou1 += 1
+                            Blanks += 1
                         End If
-                        Cou3 += 1
-                    Loop Until Cou3 = 6
-                    ' Cou1 counts trailing &HFF bytes, so the column advances only past the
+                        x += 1
+                    Loop Until x = 6
+                    ' Blanks counts trailing &HFF bytes, so the column advances only past the
                     ' others; four characters then two &HFF move it by 4.
-                    Cou4 += Cou3 - Cou1
-                    Cou2 += 2
+                    Column += x - Blanks
+                    DataOffset += 2
                 Case 1, 2, 6, 7, 9
-                    Cou2 += 1
+                    DataOffset += 1
                 Case 8
-                    Cou2 += 1
+                    DataOffset += 1
                 ' These codes carry one argument byte, skipped with the code.
                 Case 3, 5
-                    Cou2 += 2
+                    DataOffset += 2
             End Select
         Loop
 
