@@ -82,15 +82,15 @@ Partial Public Class ItemEditor_Form
         Next I
 
         Description_Combo.Items.Clear()
-        Dim start As Integer = 0
+        Dim start As Integer = 503851
         For I = 0 To 59
-            name = DecodeName(FF4Rom, 503851 + start, False)
+            name = DecodeName(FF4Rom, start, False)
 
             Description_Combo.Items.Add(Format(I, "00") & ": " & name)
-            ' The strings are packed back to back with one terminator byte each. The offset
-            ' advances by the decoded length plus one, so it stays aligned only while each
-            ' character decodes from one byte.
-            start = start + name.Length + 1
+            ' The strings are packed back to back, each ended by one 00h byte. As in GetDescription,
+            ' the next one starts after that byte: trailing FFh bytes and "@nnn" tags make the
+            ' text and byte lengths differ.
+            start = Array.IndexOf(FF4Rom, CByte(0), start) + 1
         Next I
     End Sub
 #End Region

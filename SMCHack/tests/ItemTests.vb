@@ -118,5 +118,8 @@ Public Class ItemTests
                 shown.Add(Ctl(dlg, "Description_Text").Text)
             End Sub, "Cancel_Button")
         Assert.Equal({"01: B", "01: X", "02: C", "C"}, shown)
+        ' The Item Editor lists the same descriptions from the image.
+        OpenFromMain("Open_ItemEditor", Sub(dlg) shown.Add(Ctl(dlg, "Description_Combo").Items(1)), "Cancel_Button")
+        Assert.Equal("01: B", shown(4))
     End Sub
 End Class
