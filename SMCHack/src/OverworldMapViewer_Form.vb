@@ -85,14 +85,6 @@ Public Class OverworldMapViewer_Form
         ' The trackbar value is the on-screen size of a tile in pixels, from 2 to 64.
         Dim size As Integer = TrackBar1.Value
 
-        ' The range is 255 rows or columns (63 on the moon) minus what fits on screen, plus 10.
-        ' For example, a width of 512 at size 16 gives 255 - 32 + 10 = 233.
-        HScrollBar1.Maximum = CInt(IIf(Map_OptionBox.selected = 2, 63, 255) - PictureBox1.Width / size + 10)
-        ' Clamped so that the Maximum is never set below 0.
-        If HScrollBar1.Maximum < 0 Then HScrollBar1.Maximum = 0
-        VScrollBar1.Maximum = CInt(IIf(Map_OptionBox.selected = 2, 63, 255) - PictureBox1.Height / size + 10)
-        If VScrollBar1.Maximum < 0 Then VScrollBar1.Maximum = 0
-
         Select Case Map_OptionBox.selected
             Case 0
                 Tile = OverworldTile
@@ -109,6 +101,14 @@ Public Class OverworldMapViewer_Form
                 Tile = OverworldTile
                 Max = &H100
         End Select
+
+        ' The range is the last row or column (Max - 1) minus what fits on screen, plus 10. For
+        ' example, a width of 512 at size 16 gives 255 - 32 + 10 = 233.
+        HScrollBar1.Maximum = CInt(Max - 1 - PictureBox1.Width / size + 10)
+        ' Clamped so that the Maximum is never set below 0.
+        If HScrollBar1.Maximum < 0 Then HScrollBar1.Maximum = 0
+        VScrollBar1.Maximum = CInt(Max - 1 - PictureBox1.Height / size + 10)
+        If VScrollBar1.Maximum < 0 Then VScrollBar1.Maximum = 0
 
         For i = 0 To Max - 1
             Select Case Map_OptionBox.selected
